@@ -1,0 +1,57 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents Timer1 As Timer
+    Friend WithEvents PicTitleCg01 As PictureBox
+    Friend WithEvents PicBack_Bou0_2 As PictureBox
+    Friend WithEvents PicBack_Bou0_1 As PictureBox
+    Friend WithEvents PicJiki01 As PictureBox
+    Friend WithEvents PicMYLZ1 As PictureBox
+    Friend WithEvents PicMYLZ2 As PictureBox
+    Friend WithEvents PicMYLZ3 As PictureBox
+    Friend WithEvents PicMyShot1_0 As PictureBox
+    Friend WithEvents PicMyShot1_1 As PictureBox
+    Friend WithEvents PicMyShot1_2 As PictureBox
+    Friend WithEvents PicMyShot1_3 As PictureBox
+    Friend WithEvents PicMyShot1_4 As PictureBox
+    Friend WithEvents PicMyShot2_0 As PictureBox
+    Friend WithEvents PicMyShot2_1 As PictureBox
+    Friend WithEvents PicMyShot2_2 As PictureBox
+    Friend WithEvents PicMyShot2_3 As PictureBox
+    Friend WithEvents PicMyShot2_4 As PictureBox
+    Friend WithEvents PicMyshot1ygy As PictureBox
+    Friend WithEvents PicHahenen_0_7 As PictureBox
+    Friend WithEvents PicZbak5b As PictureBox
+    Friend WithEvents PicZbak5bb As PictureBox
+    Friend WithEvents PicZbak5b_y As PictureBox
+    Friend WithEvents PicZak1_Val00 As PictureBox
+    Friend WithEvents PicZak1_Val01 As PictureBox
+    Friend WithEvents PicZak1_Val02 As PictureBox
+    Friend WithEvents PicZak1_Val03 As PictureBox
+    Friend WithEvents PicZak1_Val04 As PictureBox
+    Friend WithEvents PicZak2_Val00 As PictureBox
+    Friend WithEvents PicZak2_Val01 As PictureBox
+    Friend WithEvents PicZak4_Val00 As PictureBox
+    Friend WithEvents PicZak7_Val00 As PictureBox
+    Friend WithEvents PicZak12_Val00 As PictureBox
+    Friend WithEvents PicZak7_Val01 As PictureBox
+    Friend WithEvents PicZak12_Val01 As PictureBox
+    Friend WithEvents PicZak7_Val02 As PictureBox
+    Friend WithEvents PicZak12_Val02 As PictureBox
+    Friend WithEvents PicZak12_Val03 As PictureBox
+    Friend WithEvents PicZak7_Val03 As PictureBox
+    Friend WithEvents PicZak12_Val04 As PictureBox
+    Friend WithEvents PicZak12_Val05 As PictureBox
+    Friend WithEvents PicBoss1_Val00 As PictureBox
+    Friend WithEvents PicBoss1_Val01 As PictureBox
+    Friend WithEvents PicBoss1_Val02 As PictureBox
+    Friend WithEvents PicBoss1_Val03 As PictureBox
+    Friend WithEvents PicBoss1_Val04 As PictureBox
+    Friend WithEvents PicBoss1_Val05 As PictureBox
+    Friend WithEvents PicBoss1_Val06 As PictureBox
+    Friend WithEvents PicBoss1_Val07 As PictureBox
+    Friend WithEvents PicBoss1_Val08 As PictureBox
+    Friend WithEvents PicBoss1_La00 As PictureBox
+    Friend WithEvents PicBoss1_La01 As PictureBox
+    Friend WithEvents PicBoss1_2_4_Val00 As PictureBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PicCdCg11 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg12 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg13 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg14 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicCdCg15 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicKz_Stf_1_0 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicTx1_EndCd00 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicTx1_CGOA00 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicTx1_CGCA00 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicTx1_GoodLuck00 As System.Windows.Forms.PictureBox
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Stage1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StageEiroToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StageAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FormToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TitleBarOnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TitleBarOffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InputToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MousePlayOnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MousePlayOffToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer15ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer20ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer25ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer30ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer35ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer40ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer45ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer50ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer60ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer70ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer80ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer90ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PlayerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu6ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu8ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

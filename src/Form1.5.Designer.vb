@@ -1,0 +1,49 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents JikiSuu9ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu20ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu50ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu100ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuu1000ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DisplayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ScoreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LineGageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSuuGageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo4ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo5ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo6ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo7ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo8ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo9ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo10ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo11ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotNo12ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StopToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StaffRollFrameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShotHahenenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MutekiModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents JikiSpeedUpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackScrollNo1ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackScrollNo2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackScrollNo3ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VersionNoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PicBack_Line1_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Stage2ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PicZak1_1_0 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicZak1_1_1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicZak1_1_2 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicZak1_1_3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicZak1_1_4 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicZak1_1_0_Val00 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicZak1_1_0_Val01 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicZak1_1_1_Val00 As System.Windows.Forms.PictureBox
+End Class
