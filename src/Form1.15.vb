@@ -1,7 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private m_Back_No As Integer : Private m_Score As Integer : Private m_Gekituisuu As Integer : Private m_Jiki_No As Integer
 
     Friend WithEvents PicZak1 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak2 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak3 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak1_Bkf00 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak4 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak4_Bkf00 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak4_Bkf01 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak7 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak12 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak7_Bkf00 As System.Windows.Forms.PictureBox : Friend WithEvents PicZak12_Bkf00 As System.Windows.Forms.PictureBox
     Friend WithEvents PicBoss1 As System.Windows.Forms.PictureBox : Friend WithEvents PicBoss1_Bkf00 As System.Windows.Forms.PictureBox : Friend WithEvents PicBoss1_Bkf01 As System.Windows.Forms.PictureBox : Friend WithEvents PicBoss1_2_0 As System.Windows.Forms.PictureBox : Friend WithEvents PicBoss1_2_1 As System.Windows.Forms.PictureBox : Friend WithEvents PicBoss1_2_2 As System.Windows.Forms.PictureBox : Friend WithEvents PicBoss1_2_3 As System.Windows.Forms.PictureBox

@@ -10,7 +10,6 @@ Partial Public Class Form1
     '   WAV
     '   WAN    "\Images\ch_Teki1_1\"
     '   PNG    "PicZak1_", "PicBoss1_"
-    Const ch_Teki1_1_MAX As Integer = 59 - 3
     '   Bw_U_V1_Val0_0_0 Ëá™Ê©ü‰∏ä‰∏ãÂ∑¶Âè≥Êâì„Å°Âêà„ÅÑ1
     '   Bw_U_V1_Val1_0_0 Ëá™Ê©ü‰∏ä‰∏ãÂ∑¶Âè≥Êâì„Å°Âêà„ÅÑ1
 

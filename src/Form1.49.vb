@@ -20,7 +20,7 @@ Partial Public Class Form1
         ' At -1401 it fills 1280x720.
         If m_GameTime >= -1601 And m_GameTime <= -1400 Then
             Dim CanvasTama As Graphics = Graphics.FromImage(CanvasWork)
-            CanvasTama.DrawImage(PicTitleCg01.Image, 640 - 3.2 * (m_GameTime + 1601), 360 - 1.8 * (m_GameTime + 1601), 6.4 * (m_GameTime + 1601), 3.6 * (m_GameTime + 1601))
+            CanvasTama.DrawImage(PicTitleCg01.Image, 640 - 3.2F * (m_GameTime + 1601), 360 - 1.8F * (m_GameTime + 1601), 6.4F * (m_GameTime + 1601), 3.6F * (m_GameTime + 1601))
         End If
 
         ' Holds the full-screen title for 300 ticks.
@@ -33,7 +33,7 @@ Partial Public Class Form1
         ' by 6.4 and 3.6, so the centre stays at (640, 360). At -900 the image is 6.4x3.6.
         If m_GameTime >= -1099 And m_GameTime <= -900 Then
             Dim CanvasTama As Graphics = Graphics.FromImage(CanvasWork)
-            CanvasTama.DrawImage(PicTitleCg01.Image, 3.2 * (m_GameTime + 1099), 1.8 * (m_GameTime + 1099), 1280 - (6.4 * (m_GameTime + 1099)), 720 - (3.6 * (m_GameTime + 1099)))
+            CanvasTama.DrawImage(PicTitleCg01.Image, 3.2F * (m_GameTime + 1099), 1.8F * (m_GameTime + 1099), 1280 - (6.4F * (m_GameTime + 1099)), 720 - (3.6F * (m_GameTime + 1099)))
         End If
 
     End Sub
