@@ -278,7 +278,7 @@ Partial Public Class Form1
         InitTeki1_1_Gw_U_V1_Val0_0_0()
         InitTeki1_1_Gw_U_V1_Val1_0_0()
         InitTeki1_1_Gw_D_V1_Val0_0_0()
-        InitTeki1_1_Gw_U_V1_Val1_0_0()
+        InitTeki1_1_Gw_D_V1_Val1_0_0()
         InitTeki1_1_Bw_U_V1_Val0_0_0()
         InitTeki1_1_Bw_U_V1_Val1_0_0()
         InitTeki1_1_Bw_U_V1_Val2_0_0()

@@ -142,6 +142,11 @@ Partial Public Class Form1
             InitData1_1() '格納
         End If
 
+        ' The high score takes the score on every tick, before stage 1 clears the score.
+        If m_Score > m_HiScore Then
+            m_HiScore = m_Score
+        End If
+
         ' Score and counters are cleared only when stage 1 starts. Stages 2 and 3 keep the totals
         ' whether they are reached in sequence or picked from the menu.
         If m_Back_No = 1 Then

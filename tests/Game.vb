@@ -26,6 +26,14 @@ Module Game
         Return f
     End Function
 
+    ''' <summary>Enter jumps to stage 1; two ticks later play is open, at m_GameTime 201.</summary>
+    Function Play() As Form1
+        Dim f = Start()
+        KeyDown(f, Keys.Enter)
+        Tick(f, 2)
+        Return f
+    End Function
+
     Function Run(f As Form, name As String, ParamArray args() As Object) As Object
         Return f.GetType().GetMethod(name, Members).Invoke(f, args)
     End Function
@@ -34,12 +42,20 @@ Module Game
         Return f.GetType().GetField(name, Members).GetValue(f)
     End Function
 
-    Function Number(f As Form, name As String) As Integer
-        Return CInt(Field(f, name))
+    ''' <summary>A number field, or one element of an array field, rounded to an Integer.</summary>
+    Function Number(f As Form, name As String, ParamArray index() As Integer) As Integer
+        Dim value = Field(f, name)
+        If index.Length > 0 Then value = CType(value, Array).GetValue(index)
+        Return CInt(value)
     End Function
 
     Sub SetField(f As Form, name As String, value As Object)
         f.GetType().GetField(name, Members).SetValue(f, value)
+    End Sub
+
+    Sub SetAt(f As Form, name As String, value As Object, ParamArray index() As Integer)
+        Dim items = CType(Field(f, name), Array)
+        items.SetValue(Convert.ChangeType(value, items.GetType().GetElementType()), index)
     End Sub
 
     ''' <summary>A designer control; WithEvents fields are properties.</summary>
@@ -53,6 +69,15 @@ Module Game
         Next
     End Sub
 
+    ''' <summary>Ticks until the condition holds, failing after the given number of ticks.</summary>
+    Sub TickUntil(f As Form1, condition As Func(Of Boolean), limit As Integer)
+        For i As Integer = 1 To limit
+            Tick(f)
+            If condition() Then Return
+        Next
+        Assert.Fail("not reached in " & limit & " ticks")
+    End Sub
+
     Sub KeyDown(f As Form1, key As Keys)
         Run(f, "Form1_KeyDown", f, New KeyEventArgs(key))
     End Sub
@@ -61,8 +86,26 @@ Module Game
         Run(f, "Form1_KeyUp", f, New KeyEventArgs(key))
     End Sub
 
-    Sub Menu(f As Form1, name As String)
-        Control(Of ToolStripMenuItem)(f, name).PerformClick()
-    End Sub
+    Function Menu(f As Form1, name As String) As ToolStripMenuItem
+        Dim item = Control(Of ToolStripMenuItem)(f, name)
+        item.PerformClick()
+        Return item
+    End Function
+
+    ''' <summary>
+    ''' How many points of a 10-pixel grid on the canvas show the colour of a picture, which the
+    ''' placeholder art draws in one colour.
+    ''' </summary>
+    Function Shown(f As Form1, picture As String) As Integer
+        Dim colour = CType(Control(Of PictureBox)(f, picture).Image, Bitmap).GetPixel(0, 0).ToArgb()
+        Dim canvas = CType(Field(f, "CanvasWork"), Bitmap)
+        Dim count = 0
+        For x As Integer = 0 To canvas.Width - 1 Step 10
+            For y As Integer = 0 To canvas.Height - 1 Step 10
+                If canvas.GetPixel(x, y).ToArgb() = colour Then count += 1
+            Next
+        Next
+        Return count
+    End Function
 
 End Module

@@ -12,8 +12,7 @@ Public Class JobTests
         Game.Tick(f, 101)
         Assert.Equal(0, Game.Number(f, "m_Back_No"))
         Assert.Same(Game.Field(f, "CanvasWork"), f.BackgroundImage)
-        Dim canvas = CType(f.BackgroundImage, Bitmap)
-        Assert.NotEqual(Color.Black.ToArgb(), canvas.GetPixel(640, 360).ToArgb())
+        Assert.True(Game.Shown(f, "PicTitleCg01") > 0)
 
         Game.SetField(f, "m_GameTime", -902)
         Game.Tick(f)
@@ -21,6 +20,316 @@ Public Class JobTests
         Game.Tick(f)
         Assert.Equal(1, Game.Number(f, "m_Back_No"))
         Assert.Equal(199, Game.Number(f, "m_GameTime"))
+    End Sub
+
+    ' Job 2: from m_GameTime -1200 to 200 the arrow keys choose the ship.
+    <Fact>
+    Sub ArrowKeysChooseTheShipOnTheTitle()
+        Dim f = Game.Start()
+        Game.KeyDown(f, Keys.Right)
+        Assert.Equal(1, Game.Number(f, "m_Jiki_No"))
+
+        Game.SetField(f, "m_GameTime", -1200)
+        Game.KeyDown(f, Keys.Right)
+        Assert.Equal(2, Game.Number(f, "m_Jiki_No"))
+        Game.KeyDown(f, Keys.Up)
+        Assert.Equal(3, Game.Number(f, "m_Jiki_No"))
+        Game.KeyDown(f, Keys.Left)
+        Assert.Equal(1, Game.Number(f, "m_Jiki_No"))
+        Game.SetField(f, "m_GameTime", 200)
+        Game.KeyDown(f, Keys.Down)
+        Assert.Equal(3, Game.Number(f, "m_Jiki_No"))
+
+        Game.SetField(f, "m_GameTime", 201)
+        Game.KeyDown(f, Keys.Left)
+        Assert.Equal(3, Game.Number(f, "m_Jiki_No"))
+    End Sub
+
+    ' Job 3: in play the arrow keys move the ship 20 a tick, and it stays inside the play area.
+    <Fact>
+    Sub ArrowKeysFlyTheShipInsideThePlayArea()
+        Dim f = Game.Play()
+        Game.SetField(f, "m_GameTime", 300)
+        Game.SetField(f, "ch_Jiki1_1_Px", 100)
+        Game.SetField(f, "ch_Jiki1_1_Py", 330)
+
+        Game.KeyDown(f, Keys.Right)
+        Game.KeyDown(f, Keys.Up)
+        Game.Tick(f)
+        Assert.Equal(120, Game.Number(f, "ch_Jiki1_1_Px"))
+        Assert.Equal(310, Game.Number(f, "ch_Jiki1_1_Py"))
+        Game.KeyUp(f, Keys.Right)
+        Game.KeyUp(f, Keys.Up)
+        Game.Tick(f)
+        Assert.Equal(120, Game.Number(f, "ch_Jiki1_1_Px"))
+        Assert.Equal(310, Game.Number(f, "ch_Jiki1_1_Py"))
+
+        Game.KeyDown(f, Keys.Right)
+        Game.KeyDown(f, Keys.Down)
+        Game.Tick(f, 40)
+        Assert.Equal(800, Game.Number(f, "ch_Jiki1_1_Px"))
+        Assert.Equal(670, Game.Number(f, "ch_Jiki1_1_Py"))
+        Game.KeyUp(f, Keys.Right)
+        Game.KeyUp(f, Keys.Down)
+        Game.KeyDown(f, Keys.Left)
+        Game.KeyDown(f, Keys.Up)
+        Game.Tick(f, 60)
+        Assert.Equal(0, Game.Number(f, "ch_Jiki1_1_Px"))
+        Assert.Equal(0, Game.Number(f, "ch_Jiki1_1_Py"))
+    End Sub
+
+    ' Job 4: a held shot key fires; a shot that meets an enemy blows it up and scores.
+    <Fact>
+    Sub HeldShotKeyFiresAndShotsDestroyEnemies()
+        Dim f = Game.Play()
+        Game.SetField(f, "m_GameTime", 300)
+        Game.SetField(f, "ch_Jiki1_1_Px", 100)
+        Game.SetField(f, "ch_Jiki1_1_Py", 300)
+        PlaceEnemy(f, 0, 400, 330)
+
+        Game.KeyDown(f, Keys.Space)
+        Game.Tick(f, 2)
+        Assert.Contains(1, CType(Game.Field(f, "ch_Jiki1_1_Shot1_1_Active"), Integer()))
+
+        Game.TickUntil(f, Function() Game.Number(f, "ch_Teki1_1_BonBon", 0) = 1, 20)
+        Assert.True(Game.Number(f, "m_Score") > 0)
+        Game.TickUntil(f, Function() Game.Number(f, "ch_Teki1_1_Active", 0) = 0, 30)
+        Assert.Equal(1, Game.Number(f, "m_Gekituisuu"))
+    End Sub
+
+    ' Job 5: a stage 1 enemy flies in and fires; its hit blows the ship up and costs a life.
+    <Fact>
+    Sub EnemiesAndTheirBulletsHitTheShip()
+        Dim f = Game.Play()
+        Game.SetField(f, "m_GameTime", 1519)
+        Game.SetField(f, "ch_Jiki1_1_Px", 100)
+        Game.SetField(f, "ch_Jiki1_1_Py", 320)
+
+        Game.Tick(f)
+        Assert.Equal(1, Game.Number(f, "ch_Teki1_1_Active", 25))
+        Dim entry = Game.Number(f, "ch_Teki1_1_Px", 25)
+        Game.TickUntil(f, Function() Game.Number(f, "ch_Teki1_1_U_V1_Val0_0_0_active", 25, 1) = 1, 60)
+        Dim bullet = Game.Number(f, "ch_Teki1_1_U_V1_Val0_0_0_x", 25, 1)
+        Game.Tick(f)
+        Assert.True(Game.Number(f, "ch_Teki1_1_Px", 25) < entry)
+        Assert.True(Game.Number(f, "ch_Teki1_1_U_V1_Val0_0_0_x", 25, 1) < bullet)
+
+        Game.TickUntil(f, Function() Game.Number(f, "ch_Jiki1_1_BonBon") = 1, 300)
+        Game.TickUntil(f, Function() Game.Number(f, "m_Jiki_Suu") = 9, 30)
+    End Sub
+
+    ' Job 6: stage 1 -> 2 -> 3 -> title, each with its music, banners, ranking board and credits.
+    <Fact>
+    Sub StagesFollowEachOtherWithTheirBannersMusicAndCredits()
+        Dim f = Game.Play()
+        Game.Tick(f, 2)
+        Dim banners = {
+            New With {.Time = 400, .Picture = "PicTx1_GameStart00"},
+            New With {.Time = 5900, .Picture = "PicTx1_GameWarning00"},
+            New With {.Time = 7890, .Picture = "PicTx1_GameClear00"},
+            New With {.Time = 8100, .Picture = "PicTx1_ThankYou00"},
+            New With {.Time = 8700, .Picture = "PicScoreBana0_1"}}
+        For Each banner In banners
+            Assert.Equal(0, Game.Shown(f, banner.Picture))
+            Game.SetField(f, "m_GameTime", banner.Time - 1)
+            Game.Tick(f)
+            Assert.True(Game.Shown(f, banner.Picture) > 0, banner.Picture)
+        Next
+
+        For stage As Integer = 2 To 3
+            Game.SetField(f, "m_GameTime", 9198)
+            Game.Tick(f)
+            Assert.Equal(stage - 1, Game.Number(f, "m_Back_No"))
+            Game.Tick(f)
+            Assert.Equal(stage, Game.Number(f, "m_Back_No"))
+            Game.Tick(f, 4)
+            Assert.Equal(203, Game.Number(f, "m_GameTime"))
+        Next
+
+        ' The staff roll starts from the bottom at 410 and climbs one pixel a tick.
+        Game.SetField(f, "m_GameTime", 409)
+        Game.Tick(f)
+        Assert.Equal(820, Game.Number(f, "ch_StaffRoll1_1_Py"))
+        Game.Tick(f, 100)
+        Assert.Equal(720, Game.Number(f, "ch_StaffRoll1_1_Py"))
+        Assert.True(Game.Shown(f, "PicKz_Stf_1_0") > 0)
+
+        Game.SetField(f, "m_GameTime", 3998)
+        Game.Tick(f)
+        Assert.Equal(3, Game.Number(f, "m_Back_No"))
+        Game.Tick(f)
+        Assert.Equal(0, Game.Number(f, "m_Back_No"))
+        Assert.Equal(-1600, Game.Number(f, "m_GameTime"))
+    End Sub
+
+    ' Job 7: "1P SCORE" and "1P HISCORE" are drawn in yellow during play; F5 hides them.
+    <Fact>
+    Sub ScoreAndHighScoreAreDrawnDuringPlay()
+        Dim f = Game.Play()
+        Game.Tick(f)
+        Assert.True(YellowInScoreLines(f) > 0)
+        Game.KeyDown(f, Keys.F5)
+        Game.Tick(f)
+        Assert.Equal(0, YellowInScoreLines(f))
+    End Sub
+
+    ' Job 8: a destroyed enemy drops items that fly to the ship; each pickup scores and, with
+    ' speed-up on, adds to the ship's step. With speed-up off a pickup drops the bonus again.
+    <Fact>
+    Sub ItemsFromDestroyedEnemiesScoreAndSpeedUpTheShip()
+        Dim f = Game.Play()
+        Game.SetField(f, "m_GameTime", 1500)
+        Game.SetField(f, "ch_Jiki1_1_Px", 100)
+        Game.SetField(f, "ch_Jiki1_1_Py", 300)
+        PlaceEnemy(f, 0, 400, 330)
+        Game.KeyDown(f, Keys.Space)
+        Game.TickUntil(f, Function() Game.Number(f, "ch_Teki1_1_Active", 0) = 0, 40)
+        Game.KeyUp(f, Keys.Space)
+        Dim score = Game.Number(f, "m_Score")
+
+        ' Slot 0 on stage 1 with ship 1: each item scores 24 * 1 * 2 * 1 * 1.
+        Game.TickUntil(f, Function() Game.Number(f, "m_Itemusuu") > 0, 200)
+        Dim items = Game.Number(f, "m_Itemusuu")
+        Assert.Equal(score + 48 * items, Game.Number(f, "m_Score"))
+        Assert.Equal(items, Game.Number(f, "ch_Item1_1_Jiki1_1_Speed"))
+        Dim x = Game.Number(f, "ch_Jiki1_1_Px")
+        Game.KeyDown(f, Keys.Right)
+        Game.Tick(f)
+        Game.KeyUp(f, Keys.Right)
+        Assert.Equal(x + 20 + items, Game.Number(f, "ch_Jiki1_1_Px"))
+
+        Game.KeyDown(f, Keys.I)
+        Game.TickUntil(f, Function() Game.Number(f, "m_Itemusuu") > items, 200)
+        Assert.Equal(0, Game.Number(f, "ch_Item1_1_Jiki1_1_Speed"))
+    End Sub
+
+    ' Job 9: with Mouse Play on, the mouse places the ship and each click picks the next shot
+    ' and fires.
+    <Fact>
+    Sub MousePlacesTheShipAndClicksFire()
+        Dim f = Game.Play()
+        Dim x = Game.Number(f, "ch_Jiki1_1_Px")
+        Game.Menu(f, "MousePlayOffToolStripMenuItem")
+        MouseMove(f, 500, 300)
+        Assert.Equal(x, Game.Number(f, "ch_Jiki1_1_Px"))
+        Game.Menu(f, "MousePlayOnToolStripMenuItem")
+        MouseMove(f, 500, 300)
+        Assert.Equal(410, Game.Number(f, "ch_Jiki1_1_Px"))
+        Assert.Equal(280, Game.Number(f, "ch_Jiki1_1_Py"))
+
+        For shot As Integer = 0 To 12
+            Game.Run(f, "Form1_Click", f, EventArgs.Empty)
+            Assert.Equal(shot Mod 12, Game.Number(f, "ch_Jiki1_1_Shot1_1_No"))
+        Next
+        Assert.Equal(1, Game.Number(f, "ch_Jiki1_1_Shot1_1_Py_Ft"))
+        Game.Tick(f, 2)
+        Assert.Contains(1, CType(Game.Field(f, "ch_Jiki1_1_Shot1_1_Active"), Integer()))
+    End Sub
+
+    ' Job 10: the keyboard commands.
+    <Fact>
+    Sub KeyboardCommands()
+        Dim f = Game.Play()
+        Game.KeyDown(f, Keys.T)
+        Assert.Equal(0, Game.Number(f, "m_Back_No"))
+        Assert.Equal(-1600, Game.Number(f, "m_GameTime"))
+        Game.KeyDown(f, Keys.Enter)
+        Assert.Equal(1, Game.Number(f, "m_Back_No"))
+        Assert.Equal(199, Game.Number(f, "m_GameTime"))
+
+        Dim timer = Game.Control(Of Timer)(f, "Timer1")
+        Game.KeyDown(f, Keys.A)
+        Assert.True(timer.Enabled)
+        Game.KeyDown(f, Keys.S)
+        Assert.False(timer.Enabled)
+
+        Dim switches = {
+            New With {.Field = "m_SpeedUp_On", .Off = Keys.I, .[On] = Keys.U},
+            New With {.Field = "m_Muteki_On", .Off = Keys.P, .[On] = Keys.O},
+            New With {.Field = "m_Jiki_Suu_Gage_On", .Off = Keys.F3, .[On] = Keys.F4},
+            New With {.Field = "m_Score_On", .Off = Keys.F5, .[On] = Keys.F6},
+            New With {.Field = "Tenmetu", .Off = Keys.F9, .[On] = Keys.F10}}
+        For Each switch In switches
+            Game.KeyDown(f, switch.Off)
+            Assert.Equal(0, Game.Number(f, switch.Field))
+            Game.KeyDown(f, switch.On)
+            Assert.Equal(1, Game.Number(f, switch.Field))
+        Next
+
+        Game.KeyDown(f, Keys.F12)
+        Assert.Equal(FormBorderStyle.None, f.FormBorderStyle)
+        Game.KeyDown(f, Keys.F11)
+        Assert.Equal(FormBorderStyle.Sizable, f.FormBorderStyle)
+        Game.KeyDown(f, Keys.Escape)
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    ' Job 11: every item of the right-click menu.
+    <Fact>
+    Sub RightClickMenu()
+        Dim f = Game.Play()
+        Dim stages = {
+            New With {.Item = "Stage2ToolStripMenuItem", .Back = 2, .Time = 199},
+            New With {.Item = "StageEiroToolStripMenuItem", .Back = 3, .Time = 199},
+            New With {.Item = "StageAllToolStripMenuItem", .Back = 0, .Time = -1600},
+            New With {.Item = "Stage1ToolStripMenuItem", .Back = 1, .Time = 199}}
+        For Each stage In stages
+            Game.Menu(f, stage.Item)
+            Assert.Equal(stage.Back, Game.Number(f, "m_Back_No"))
+            Assert.Equal(stage.Time, Game.Number(f, "m_GameTime"))
+        Next
+
+        Game.Menu(f, "TitleBarOffToolStripMenuItem")
+        Assert.Equal(FormBorderStyle.None, f.FormBorderStyle)
+        Game.Menu(f, "TitleBarOnToolStripMenuItem")
+        Assert.Equal(FormBorderStyle.Sizable, f.FormBorderStyle)
+        Game.Menu(f, "MousePlayOffToolStripMenuItem")
+        Assert.Equal(0, Game.Number(f, "m_Mouse_Play_On"))
+        Game.Menu(f, "MousePlayOnToolStripMenuItem")
+        Assert.Equal(1, Game.Number(f, "m_Mouse_Play_On"))
+
+        For Each interval In {5, 10, 15, 20, 25, 30, 35, 40, 45, 50, 60, 70, 80, 90, 100}
+            Game.Menu(f, "Timer" & interval & "ToolStripMenuItem")
+            Assert.Equal(interval, Game.Control(Of Timer)(f, "Timer1").Interval)
+        Next
+        For Each lives In {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 20, 50, 100, 1000}
+            Game.Menu(f, "JikiSuu" & lives & "ToolStripMenuItem")
+            Assert.Equal(lives, Game.Number(f, "m_Jiki_Suu"))
+        Next
+        For shot As Integer = 1 To 12
+            Game.SetField(f, "ch_Jiki1_1_Shot1_1_Py_Ft", 0)
+            Game.Menu(f, "ShotNo" & shot & "ToolStripMenuItem")
+            Assert.Equal(shot - 1, Game.Number(f, "ch_Jiki1_1_Shot1_1_No"))
+            Assert.Equal(1, Game.Number(f, "ch_Jiki1_1_Shot1_1_Py_Ft"))
+        Next
+        For scroll As Integer = 1 To 3
+            Game.Menu(f, "BackScrollNo" & scroll & "ToolStripMenuItem")
+            Assert.Equal(scroll - 1, Game.Number(f, "m_Back_Scroll_No"))
+        Next
+
+        ' The check boxes start unchecked: the first click checks and sets 1, the next clears.
+        Dim toggles = {
+            New With {.Item = "ScoreToolStripMenuItem", .Field = "m_Score_On"},
+            New With {.Item = "LineGageToolStripMenuItem", .Field = "m_Gage_On"},
+            New With {.Item = "JikiSuuGageToolStripMenuItem", .Field = "m_Jiki_Suu_Gage_On"},
+            New With {.Item = "StaffRollFrameToolStripMenuItem", .Field = "m_Kz_Staff_Roll_On"},
+            New With {.Item = "ShotHahenenToolStripMenuItem", .Field = "m_Teki_Bakuen_On"},
+            New With {.Item = "MutekiModeToolStripMenuItem", .Field = "m_Muteki_On"},
+            New With {.Item = "JikiSpeedUpToolStripMenuItem", .Field = "m_SpeedUp_On"}}
+        For Each toggle In toggles
+            Game.SetField(f, toggle.Field, 0)
+            Game.Menu(f, toggle.Item)
+            Assert.Equal(1, Game.Number(f, toggle.Field))
+            Game.Menu(f, toggle.Item)
+            Assert.Equal(0, Game.Number(f, toggle.Field))
+        Next
+        Game.Menu(f, "StopToolStripMenuItem")
+        Assert.False(Game.Control(Of Timer)(f, "Timer1").Enabled)
+        Game.Menu(f, "StopToolStripMenuItem")
+        Assert.True(Game.Control(Of Timer)(f, "Timer1").Enabled)
+
+        Game.Menu(f, "ExitToolStripMenuItem")
+        Assert.True(f.IsDisposed)
     End Sub
 
     ' Job 12: About -> Version No opens the Version1 window with the program's name and version.
@@ -36,5 +345,30 @@ Public Class JobTests
         Game.Control(Of Button)(shown, "ButtonOK").PerformClick()
         Assert.Empty(Application.OpenForms.OfType(Of Version1)())
     End Sub
+
+    ''' <summary>Puts enemy slot i at a standstill at (x, y), in play.</summary>
+    Private Shared Sub PlaceEnemy(f As Form1, i As Integer, x As Integer, y As Integer)
+        Game.SetAt(f, "ch_Teki1_1_Px", x, i)
+        Game.SetAt(f, "ch_Teki1_1_Py", y, i)
+        Game.SetAt(f, "ch_Teki1_1_Dx", 0, i)
+        Game.SetAt(f, "ch_Teki1_1_Dy", 0, i)
+        Game.SetAt(f, "ch_Teki1_1_Active", 1, i)
+    End Sub
+
+    Private Shared Sub MouseMove(f As Form1, x As Integer, y As Integer)
+        Game.Run(f, "Form1_MouseMove", f, New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
+    End Sub
+
+    ''' <summary>Pure yellow pixels where DisplayScore1_1_1 writes its two lines.</summary>
+    Private Shared Function YellowInScoreLines(f As Form1) As Integer
+        Dim canvas = CType(Game.Field(f, "CanvasWork"), Bitmap)
+        Dim count = 0
+        For x As Integer = 52 To 200
+            For y As Integer = 13 To 32
+                If canvas.GetPixel(x, y).ToArgb() = Color.Yellow.ToArgb() Then count += 1
+            Next
+        Next
+        Return count
+    End Function
 
 End Class
