@@ -81,13 +81,7 @@ Public Class JobTests
     ' Job 4: a held shot key fires; a shot that meets an enemy blows it up and scores.
     <Fact>
     Sub HeldShotKeyFiresAndShotsDestroyEnemies()
-        Dim f = Game.Play()
-        Game.SetField(f, "m_GameTime", 300)
-        Game.SetField(f, "ch_Jiki1_1_Px", 100)
-        Game.SetField(f, "ch_Jiki1_1_Py", 300)
-        PlaceEnemy(f, 0, 400, 330)
-
-        Game.KeyDown(f, Keys.Space)
+        Dim f = FiringAtAnEnemy(300)
         Game.Tick(f, 2)
         Assert.Contains(1, CType(Game.Field(f, "ch_Jiki1_1_Shot1_1_Active"), Integer()))
 
@@ -177,12 +171,7 @@ Public Class JobTests
     ' speed-up on, adds to the ship's step. With speed-up off a pickup drops the bonus again.
     <Fact>
     Sub ItemsFromDestroyedEnemiesScoreAndSpeedUpTheShip()
-        Dim f = Game.Play()
-        Game.SetField(f, "m_GameTime", 1500)
-        Game.SetField(f, "ch_Jiki1_1_Px", 100)
-        Game.SetField(f, "ch_Jiki1_1_Py", 300)
-        PlaceEnemy(f, 0, 400, 330)
-        Game.KeyDown(f, Keys.Space)
+        Dim f = FiringAtAnEnemy(1500)
         Game.TickUntil(f, Function() Game.Number(f, "ch_Teki1_1_Active", 0) = 0, 40)
         Game.KeyUp(f, Keys.Space)
         Dim score = Game.Number(f, "m_Score")
@@ -346,14 +335,23 @@ Public Class JobTests
         Assert.Empty(Application.OpenForms.OfType(Of Version1)())
     End Sub
 
-    ''' <summary>Puts enemy slot i at a standstill at (x, y), in play.</summary>
-    Private Shared Sub PlaceEnemy(f As Form1, i As Integer, x As Integer, y As Integer)
-        Game.SetAt(f, "ch_Teki1_1_Px", x, i)
-        Game.SetAt(f, "ch_Teki1_1_Py", y, i)
-        Game.SetAt(f, "ch_Teki1_1_Dx", 0, i)
-        Game.SetAt(f, "ch_Teki1_1_Dy", 0, i)
-        Game.SetAt(f, "ch_Teki1_1_Active", 1, i)
-    End Sub
+    ''' <summary>
+    ''' Stage 1 at the given time, the ship at (100, 300) holding Space, and enemy slot 0 standing
+    ''' still in its line of fire at (400, 330).
+    ''' </summary>
+    Private Shared Function FiringAtAnEnemy(time As Integer) As Form1
+        Dim f = Game.Play()
+        Game.SetField(f, "m_GameTime", time)
+        Game.SetField(f, "ch_Jiki1_1_Px", 100)
+        Game.SetField(f, "ch_Jiki1_1_Py", 300)
+        Game.SetAt(f, "ch_Teki1_1_Px", 400, 0)
+        Game.SetAt(f, "ch_Teki1_1_Py", 330, 0)
+        Game.SetAt(f, "ch_Teki1_1_Dx", 0, 0)
+        Game.SetAt(f, "ch_Teki1_1_Dy", 0, 0)
+        Game.SetAt(f, "ch_Teki1_1_Active", 1, 0)
+        Game.KeyDown(f, Keys.Space)
+        Return f
+    End Function
 
     Private Shared Sub MouseMove(f As Form1, x As Integer, y As Integer)
         Game.Run(f, "Form1_MouseMove", f, New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
