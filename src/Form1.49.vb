@@ -142,11 +142,6 @@ Partial Public Class Form1
             InitData1_1() '格納
         End If
 
-        ' The high score takes the score on every tick, before stage 1 clears the score.
-        If m_Score > m_HiScore Then
-            m_HiScore = m_Score
-        End If
-
         ' Score and counters are cleared only when stage 1 starts. Stages 2 and 3 keep the totals
         ' whether they are reached in sequence or picked from the menu.
         If m_Back_No = 1 Then
@@ -288,6 +283,11 @@ Partial Public Class Form1
         ' START BUTTON
         Draw_Gage1_1_1(CanvasWork)
         DrawJikiSuu1_1_1(CanvasWork, 600)
+        ' The high score takes the score on every tick, after this tick's points are added and
+        ' before both are drawn; stage 1 clears the score at the top of a later tick.
+        If m_Score > m_HiScore Then
+            m_HiScore = m_Score
+        End If
         DisplayScore1_1_1(CanvasWork)
 
         ' タイトル

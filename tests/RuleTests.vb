@@ -6,24 +6,31 @@ Imports CombatFXVB01
 ''' </summary>
 Public Class RuleTests
 
-    ' The high score takes the best score, and stage 1 clearing the score after T leaves it.
+    ' The high score takes the best score, including points added on the same tick, and stage 1
+    ' clearing the score after T leaves it.
     <Fact>
     Sub HighScoreKeepsTheBestScoreAfterARestart()
         Dim f = Game.Play()
-        Game.SetField(f, "m_Score", 500)
+        ' An enemy whose explosion ends on the next tick.
+        For Each pair In {("ch_Teki1_1_Active", 1), ("ch_Teki1_1_BonBon", 1), ("ch_Teki1_1_BonBon_Cnt", 21),
+                          ("ch_Teki1_1_Px", 300), ("ch_Teki1_1_Py", 300)}
+            Game.SetAt(f, pair.Item1, pair.Item2, 0)
+        Next
         Game.Tick(f)
-        Assert.Equal(500, Game.Number(f, "m_HiScore"))
+        Dim best = Game.Number(f, "m_Score")
+        Assert.True(best > 0)
+        Assert.Equal(best, Game.Number(f, "m_HiScore"))
 
         Game.KeyDown(f, Keys.T)
         Game.SetField(f, "m_GameTime", -901)
         Game.Tick(f, 3)
         Assert.Equal(201, Game.Number(f, "m_GameTime"))
         Assert.Equal(0, Game.Number(f, "m_Score"))
-        Assert.Equal(500, Game.Number(f, "m_HiScore"))
+        Assert.Equal(best, Game.Number(f, "m_HiScore"))
 
-        Game.SetField(f, "m_Score", 300)
+        Game.SetField(f, "m_Score", best - 1)
         Game.Tick(f)
-        Assert.Equal(500, Game.Number(f, "m_HiScore"))
+        Assert.Equal(best, Game.Number(f, "m_HiScore"))
     End Sub
 
     ' A restart clears every enemy, enemy bullet and item still in flight.
