@@ -48,10 +48,7 @@ Public Class JobTests
     ' Job 3: in play the arrow keys move the ship 20 a tick, and it stays inside the play area.
     <Fact>
     Sub ArrowKeysFlyTheShipInsideThePlayArea()
-        Dim f = Game.Play()
-        Game.SetField(f, "m_GameTime", 300)
-        Game.SetField(f, "ch_Jiki1_1_Px", 100)
-        Game.SetField(f, "ch_Jiki1_1_Py", 330)
+        Dim f = ShipAt(300, 100, 330)
 
         Game.KeyDown(f, Keys.Right)
         Game.KeyDown(f, Keys.Up)
@@ -94,10 +91,7 @@ Public Class JobTests
     ' Job 5: a stage 1 enemy flies in and fires; its hit blows the ship up and costs a life.
     <Fact>
     Sub EnemiesAndTheirBulletsHitTheShip()
-        Dim f = Game.Play()
-        Game.SetField(f, "m_GameTime", 1519)
-        Game.SetField(f, "ch_Jiki1_1_Px", 100)
-        Game.SetField(f, "ch_Jiki1_1_Py", 320)
+        Dim f = ShipAt(1519, 100, 320)
 
         Game.Tick(f)
         Assert.Equal(1, Game.Number(f, "ch_Teki1_1_Active", 25))
@@ -340,16 +334,22 @@ Public Class JobTests
     ''' still in its line of fire at (400, 330).
     ''' </summary>
     Private Shared Function FiringAtAnEnemy(time As Integer) As Form1
-        Dim f = Game.Play()
-        Game.SetField(f, "m_GameTime", time)
-        Game.SetField(f, "ch_Jiki1_1_Px", 100)
-        Game.SetField(f, "ch_Jiki1_1_Py", 300)
+        Dim f = ShipAt(time, 100, 300)
         Game.SetAt(f, "ch_Teki1_1_Px", 400, 0)
         Game.SetAt(f, "ch_Teki1_1_Py", 330, 0)
         Game.SetAt(f, "ch_Teki1_1_Dx", 0, 0)
         Game.SetAt(f, "ch_Teki1_1_Dy", 0, 0)
         Game.SetAt(f, "ch_Teki1_1_Active", 1, 0)
         Game.KeyDown(f, Keys.Space)
+        Return f
+    End Function
+
+    ''' <summary>Stage 1 in play at the given time, with the ship at (x, y).</summary>
+    Private Shared Function ShipAt(time As Integer, x As Integer, y As Integer) As Form1
+        Dim f = Game.Play()
+        Game.SetField(f, "m_GameTime", time)
+        Game.SetField(f, "ch_Jiki1_1_Px", x)
+        Game.SetField(f, "ch_Jiki1_1_Py", y)
         Return f
     End Function
 
