@@ -17,6 +17,7 @@ Partial Public Class Form1
             '上から出てくる
             g = Graphics.FromImage(CanvasWork)
             g.DrawImage(Img, New Rectangle((New Point(ch_Jiki1_1_Px + 80, ch_Jiki1_1_Py + 30 - 5 * (ch_Jiki1_1_BonBon_Cnt - 1))), New Size(42 * (ch_Jiki1_1_BonBon_Cnt - 1), 10 * (ch_Jiki1_1_BonBon_Cnt - 1))), New Rectangle(New Point(0, 0), New Size(420, 100)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
 
         If ch_Jiki1_1_BonBon_Cnt >= 11 And ch_Jiki1_1_BonBon_Cnt <= 110 Then
@@ -32,6 +33,8 @@ Partial Public Class Form1
             ' At full size with its top at Py-20, the blade's vertical center is Py+30, level with
             ' the rotation center.
             g.DrawImage(Img, New Rectangle((New Point(ch_Jiki1_1_Px + 80, ch_Jiki1_1_Py + 30 - 50)), New Size(420, 100)), New Rectangle(New Point(0, 0), New Size(420, 100)), GraphicsUnit.Pixel)
+            g.Dispose()
+            m.Dispose()
         End If
 
         If ch_Jiki1_1_BonBon_Cnt >= 111 And ch_Jiki1_1_BonBon_Cnt <= 120 Then
@@ -40,6 +43,7 @@ Partial Public Class Form1
             ' Frames 111 to 120 shrink it by 10 percent per frame and push its top down 5 pixels,
             ' reaching 42 by 10 at frame 120.
             g.DrawImage(Img, New Rectangle((New Point(ch_Jiki1_1_Px + 80, ch_Jiki1_1_Py + 30 - 50 + 5 * (ch_Jiki1_1_BonBon_Cnt - 111))), New Size(420 - 42 * (ch_Jiki1_1_BonBon_Cnt - 111), 100 - 10 * (ch_Jiki1_1_BonBon_Cnt - 111))), New Rectangle(New Point(0, 0), New Size(420, 100)), GraphicsUnit.Pixel)
+            g.Dispose()
         End If
 
     End Sub
@@ -170,6 +174,7 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
 
                             g.DrawImage(PicZbak5bb.Image, New Rectangle((New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) - 10)), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
 
                         If I1_1_0 >= 16 And I1_1_0 <= 31 Then
@@ -177,6 +182,7 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
 
                             g.DrawImage(PicZbak5bb.Image, New Rectangle((New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) - 20)), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
 
                         If I1_1_0 >= 32 And I1_1_0 <= 47 Then
@@ -184,6 +190,7 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
 
                             g.DrawImage(PicZbak5bb.Image, New Rectangle((New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) - 30)), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
 
                         If I1_1_0 >= 48 And I1_1_0 <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
@@ -191,6 +198,7 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
 
                             g.DrawImage(PicZbak5bb.Image, New Rectangle((New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) - 40)), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
 
                         ' The same size steps apply to the second slot group. An index that falls
@@ -200,6 +208,7 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
 
                             g.DrawImage(PicZbak5bb.Image, New Rectangle((New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) - 10, ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) - 10)), New Size(20, 20)), New Rectangle(New Point(80, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
 
                         If I1_1_0 >= 80 And I1_1_0 <= 96 Then
@@ -207,6 +216,7 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
 
                             g.DrawImage(PicZbak5bb.Image, New Rectangle((New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) - 20, ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) - 20)), New Size(40, 40)), New Rectangle(New Point(160, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
 
                         If I1_1_0 >= 98 And I1_1_0 <= 109 Then
@@ -214,6 +224,7 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
 
                             g.DrawImage(PicZbak5bb.Image, New Rectangle((New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) - 30, ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) - 30)), New Size(60, 60)), New Rectangle(New Point(240, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
 
                         If I1_1_0 >= 110 And I1_1_0 <= ch_Jiki1_1_Bakuhatuen1_1_0_MAX Then
@@ -221,6 +232,7 @@ Partial Public Class Form1
                             g = Graphics.FromImage(CanvasWork)
 
                             g.DrawImage(PicZbak5bb.Image, New Rectangle((New Point(ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) - 40, ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) - 40)), New Size(80, 80)), New Rectangle(New Point(400, 0), New Size(80, 80)), GraphicsUnit.Pixel)
+                            g.Dispose()
                         End If
 
                     End If
@@ -489,6 +501,8 @@ Partial Public Class Form1
                                     ' The sprite is drawn unscaled at 32 by 16, so (x+16, y+8) is
                                     ' its center, the point used by the homing and pickup tests.
                                     g.DrawImage(PicItem1_1.Image, New Rectangle((New Point(ch_Item1_1_x(I1_1_0, J1_1_0), ch_Item1_1_y(I1_1_0, J1_1_0))), New Size(32, 16)), New Rectangle(New Point(0, 0), New Size(32, 16)), GraphicsUnit.Pixel)
+                                    g.Dispose()
+                                    m.Dispose()
                                 End If
 
                             End If
