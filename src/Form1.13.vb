@@ -268,6 +268,8 @@ Partial Public Class Form1
         CanvasBkfGrP.DrawImage(PicZak4_Robo0_5_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - (225) + (80) + (446), (ch_Teki1_1_Py(ti1_1) - (127) + (146) - (41) - (4) * (ch_Teki1_1_Rtk1_2(ti1_1)) + (203) + (5.5F) * (ch_Teki1_1_BkfCnt1_1(ti1_1))), 310 - (31) * (ch_Teki1_1_BkfCnt1_1(ti1_1)), 110 - (11) * (ch_Teki1_1_BkfCnt1_1(ti1_1)))
 
         CanvasBkfGrP.DrawImage(PicZak4_Robo0_5.Image, ch_Teki1_1_Px(ti1_1) - (225) + (80), ch_Teki1_1_Py(ti1_1) - (127) + (146) - (41) - (4) * (ch_Teki1_1_Rtk1_2(ti1_1)), 500, 300)
+        CanvasBkfGrP.Dispose()
+        RorBkfMatrix.Dispose()
 
 
         Dim RorFootMatrix As New System.Drawing.Drawing2D.Matrix
@@ -278,6 +280,8 @@ Partial Public Class Form1
         Dim FootGrP As Graphics = Graphics.FromImage(CanvasWork)
         FootGrP.Transform = RorFootMatrix
         FootGrP.DrawImage(PicZak4_Robo0_6.Image, ch_Teki1_1_Px(ti1_1) - (225) + (80) - (209), ch_Teki1_1_Py(ti1_1) - (127) + (146) + (113) - (41) - (3) * (ch_Teki1_1_Rtk1_2(ti1_1)), 350, 100)
+        FootGrP.Dispose()
+        RorFootMatrix.Dispose()
 
         Dim NskMatrix As New System.Drawing.Drawing2D.Matrix
         ' Each unit of Rt1_4 to Rt1_7 is worth 2 degrees, e.g. Rt1_5 raised by 10 tilts the gun 20
@@ -302,6 +306,8 @@ Partial Public Class Form1
             CanvasNskGrP.DrawImage(PicZak4_Robo0_4.Image, ch_Teki1_1_Px(ti1_1) - (225) - (ch_Jiki1_1_Shot1_1_MAX) + (90) - (9) * (ch_Teki1_1_Rt1_2(ti1_1)) + (299) + (10), ch_Teki1_1_Py(ti1_1) - (127) - (ch_Teki1_1_Bakuhatuen1_1_0_MAX) - (154), 500, 300)
 
         End If
+        CanvasNskGrP.Dispose()
+        NskMatrix.Dispose()
 
         Dim BkfMatrix As New System.Drawing.Drawing2D.Matrix
         ' The pivot is on the arm image's left edge, 42 px down, so the arm swings from its left
@@ -315,6 +321,8 @@ Partial Public Class Form1
 
 
         CanvasBkfGr.DrawImage(PicZak4_Robo0_1.Image, ch_Teki1_1_Px(ti1_1) - (225) + (333), ch_Teki1_1_Py(ti1_1) - (127) + (123), 380, 150)
+        CanvasBkfGr.Dispose()
+        BkfMatrix.Dispose()
 
         ' Only index 46 draws this flame.
         If ti1_1 = 46 Then
@@ -327,6 +335,8 @@ Partial Public Class Form1
             ' stays on the pivot x. The 7.4 shift is half the 14.8 height loss, keeping the flame
             ' centred on the pivot y.
             CanvasBkf0_0_Bd00GrP.DrawImage(PicZak4_Robo0_0_Bd00.Image, ch_Teki1_1_Px(ti1_1) - (225) + (47) - (500) + (50) * (ch_Teki1_1_BkfCnt1_1(ti1_1)), (ch_Teki1_1_Py(ti1_1) - (127) + (225) - (74) + (7.4F) * (ch_Teki1_1_BkfCnt1_1(ti1_1))), 500 - (50) * (ch_Teki1_1_BkfCnt1_1(ti1_1)), 148 - (14.8F) * (ch_Teki1_1_BkfCnt1_1(ti1_1)))
+            CanvasBkf0_0_Bd00GrP.Dispose()
+            Bkf0_0_Bd00Matrix.Dispose()
 
         End If
 
@@ -334,6 +344,7 @@ Partial Public Class Form1
         ' in front. A new Graphics has an identity transform, so the body is drawn unrotated.
         Dim CanvasGr As Graphics = Graphics.FromImage(CanvasWork)
         CanvasGr.DrawImage(PicZak4_Robo0_0.Image, ch_Teki1_1_Px(ti1_1) - (225), ch_Teki1_1_Py(ti1_1) - (127), 480, 284)
+        CanvasGr.Dispose()
 
         '加速0--------------------------------------------------------------
 
@@ -345,6 +356,8 @@ Partial Public Class Form1
         CanvasBkf0_1_Gr.DrawImage(PicZak4_Robo0_1_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - (225) + (333) + (343), ch_Teki1_1_Py(ti1_1) - (127) + (123) + (26), 170 - (17) * (ch_Teki1_1_BkfCnt1_1(ti1_1)), 50)
 
         CanvasBkf0_1_Gr.DrawImage(PicZak4_Robo0_1.Image, ch_Teki1_1_Px(ti1_1) - (225) + (333), ch_Teki1_1_Py(ti1_1) - (127) + (123), 380, 150)
+        CanvasBkf0_1_Gr.Dispose()
+        Bkf0_1_Matrix.Dispose()
 
         Dim NskNnmMatrix As New System.Drawing.Drawing2D.Matrix
         ' Every term has the opposite sign to the rear gun's, so the front gun tilts the other way
@@ -362,6 +375,8 @@ Partial Public Class Form1
 
             CanvasNskNnmGrP.DrawImage(PicZak4_Robo0_4.Image, ch_Teki1_1_Px(ti1_1) - (225) - (ch_Jiki1_1_Shot1_1_MAX) + (90) - (9) * (ch_Teki1_1_Rt1_2(ti1_1)) + (299) + (10), ch_Teki1_1_Py(ti1_1) - (127) - (ch_Teki1_1_Bakuhatuen1_1_0_MAX) - (154), 500, 300)
         End If
+        CanvasNskNnmGrP.Dispose()
+        NskNnmMatrix.Dispose()
 
         Dim RorFootNnmMatrix As New System.Drawing.Drawing2D.Matrix
         ' The front leg takes -Rtk1_2 and its foot +Rtk1_2, the reverse of the rear pair, so the
@@ -374,12 +389,16 @@ Partial Public Class Form1
         CanvasBkfNnmGrP.DrawImage(PicZak4_Robo0_5_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - (225) + (80) + (446), (ch_Teki1_1_Py(ti1_1) - (127) + (146) - (41) - (4) * (ch_Teki1_1_Rtk1_2(ti1_1)) + (203) + (5.5F) * (ch_Teki1_1_BkfCnt1_1(ti1_1))), 310 - (31) * (ch_Teki1_1_BkfCnt1_1(ti1_1)), 110 - (11) * (ch_Teki1_1_BkfCnt1_1(ti1_1)))
 
         CanvasBkfNnmGrP.DrawImage(PicZak4_Robo0_5.Image, ch_Teki1_1_Px(ti1_1) - (225) + (80), ch_Teki1_1_Py(ti1_1) - (127) + (146) - (41) - (4) * (ch_Teki1_1_Rtk1_2(ti1_1)), 500, 300)
+        CanvasBkfNnmGrP.Dispose()
+        RorFootNnmMatrix.Dispose()
 
         Dim RorFootNnm2Matrix As New System.Drawing.Drawing2D.Matrix
         RorFootNnm2Matrix.RotateAt(ch_Teki1_1_Rtk1_2(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - (225) + (80) - (209) + 350, ch_Teki1_1_Py(ti1_1) - (127) + (146) + (113) - (41) - (3) * (ch_Teki1_1_Rtk1_2(ti1_1)) + (50)))
         Dim Foot2NnmGrP As Graphics = Graphics.FromImage(CanvasWork)
         Foot2NnmGrP.Transform = RorFootNnm2Matrix
         Foot2NnmGrP.DrawImage(PicZak4_Robo0_6.Image, ch_Teki1_1_Px(ti1_1) - (225) + (80) - (209), ch_Teki1_1_Py(ti1_1) - (127) + (146) + (113) - (41) - (3) * (ch_Teki1_1_Rtk1_2(ti1_1)), 350, 100)
+        Foot2NnmGrP.Dispose()
+        RorFootNnm2Matrix.Dispose()
 
     End Sub
 
