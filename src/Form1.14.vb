@@ -28,6 +28,8 @@ Partial Public Class Form1
         ' pixel.
         CanvasG2D1.DrawImage(PicZak4_Robo0_5_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 225 + 80 + 446, CInt(ch_Teki1_1_Py(ti1_1) - 127 + 146 - 41 - 4 * ch_Teki1_1_Rtk1_2(ti1_1) + 203 + 5.5 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 310 - 31 * ch_Teki1_1_BkfCnt1_1(ti1_1), 110 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         CanvasG2D1.DrawImage(PicSt2_Zak12_Robo0_5.Image, ch_Teki1_1_Px(ti1_1) - 225 + 80, ch_Teki1_1_Py(ti1_1) - 127 + 146 - 41 - 4 * ch_Teki1_1_Rtk1_2(ti1_1), 500, 300)
+        CanvasG2D1.Dispose()
+        atg.Dispose()
         atg = New Drawing2D.Matrix
         ' Same pivot with the opposite angle, so this part swings against the one above. The front
         ' copies at the end swap both signs.
@@ -36,6 +38,8 @@ Partial Public Class Form1
         CanvasG2D1.Transform = atg
         CanvasG2D1.DrawImage(PicSt2_Zak12_Robo0_6.Image, ch_Teki1_1_Px(ti1_1) - 225 + 80 - 209, ch_Teki1_1_Py(ti1_1) - 127 + 146 + 113 - 41 - 3 * ch_Teki1_1_Rtk1_2(ti1_1), 350, 100)
         'PicSt2_Zak12_Robo0_3, PicZak4_Robo0_2, ch_Teki1_1_Bakuhatuen1_1_0_MAX
+        CanvasG2D1.Dispose()
+        atg.Dispose()
         atg = New Drawing2D.Matrix
         ' The angle is twice (Rt1_4 - Rt1_5 - Rt1_6 + Rt1_7), and the front copy negates it. The
         ' pivot lies 526 right of and 87 below the part's top-left corner, which moves 9 px left
@@ -54,6 +58,8 @@ Partial Public Class Form1
             CanvasG2D1.DrawImage(PicSt2_Zak12_Robo0_4.Image, ch_Teki1_1_Px(ti1_1) - 225 - ch_Jiki1_1_Shot1_1_MAX + 90 - 9 * ch_Teki1_1_Rt1_2(ti1_1) + 299 + 10, ch_Teki1_1_Py(ti1_1) - 127 - ch_Teki1_1_Bakuhatuen1_1_0_MAX - 154, 500, 300)
         End If
         'PicZak4_Robo0_1_Bkf, PicSt2_Zak12_Robo0_1
+        CanvasG2D1.Dispose()
+        atg.Dispose()
         atg = New Drawing2D.Matrix
         atg.RotateAt(ch_Teki1_1_Rtk1_2(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 225 + 333, ch_Teki1_1_Py(ti1_1) - 127 + 123 + 42))
         CanvasG2D1 = Graphics.FromImage(CanvasWork)
@@ -63,6 +69,8 @@ Partial Public Class Form1
         ' Drawn for slot 46 only.
         If ti1_1 = 46 Then
             'PicZak4_Robo0_0_Bd, PicSt2_Zak12_Robo0_0
+            CanvasG2D1.Dispose()
+            atg.Dispose()
             atg = New Drawing2D.Matrix
             atg.RotateAt(ch_Teki1_1_Rtk1_2(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 225 + 47, ch_Teki1_1_Py(ti1_1) - 127 + 225))
             CanvasG2D1 = Graphics.FromImage(CanvasWork)
@@ -73,8 +81,12 @@ Partial Public Class Form1
         End If
         ' A new Graphics has the identity transform, so the body is never rotated. Px and Py lie
         ' 225 and 127 px right of and below its top-left corner.
-        Graphics.FromImage(CanvasWork).DrawImage(PicSt2_Zak12_Robo0_0.Image, ch_Teki1_1_Px(ti1_1) - 225, ch_Teki1_1_Py(ti1_1) - 127, 480, 284)
+        Using CanvasG2D2 As Graphics = Graphics.FromImage(CanvasWork)
+            CanvasG2D2.DrawImage(PicSt2_Zak12_Robo0_0.Image, ch_Teki1_1_Px(ti1_1) - 225, ch_Teki1_1_Py(ti1_1) - 127, 480, 284)
+        End Using
         'PicZak4_Robo0_1_Bkf, PicSt2_Zak12_Robo0_1
+        CanvasG2D1.Dispose()
+        atg.Dispose()
         atg = New Drawing2D.Matrix
         atg.RotateAt(0 - ch_Teki1_1_Rtk1_2(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 225 + 333, ch_Teki1_1_Py(ti1_1) - 127 + 123 + 42))
         CanvasG2D1 = Graphics.FromImage(CanvasWork)
@@ -82,6 +94,8 @@ Partial Public Class Form1
         CanvasG2D1.DrawImage(PicZak4_Robo0_1_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 225 + 333 + 343, ch_Teki1_1_Py(ti1_1) - 127 + 123 + 26, 170 - 17 * ch_Teki1_1_BkfCnt1_1(ti1_1), 50)
         CanvasG2D1.DrawImage(PicSt2_Zak12_Robo0_1.Image, ch_Teki1_1_Px(ti1_1) - 225 + 333, ch_Teki1_1_Py(ti1_1) - 127 + 123, 380, 150)
         'PicSt2_Zak12_Robo0_3, PicZak4_Robo0_2, ch_Teki1_1_Bakuhatuen1_1_0_MAX
+        CanvasG2D1.Dispose()
+        atg.Dispose()
         atg = New Drawing2D.Matrix
         ' Front copy of the rear block, with the angle negated.
         atg.RotateAt(2 * ch_Teki1_1_Rt1_4(ti1_1) - 2 * ch_Teki1_1_Rt1_5(ti1_1) - 2 * ch_Teki1_1_Rt1_6(ti1_1) + 2 * ch_Teki1_1_Rt1_7(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 225 - ch_Jiki1_1_Shot1_1_MAX + 90 - 9 * ch_Teki1_1_Rt1_2(ti1_1) + 526, ch_Teki1_1_Py(ti1_1) - 127 - 15 + 87))
@@ -95,6 +109,8 @@ Partial Public Class Form1
             CanvasG2D1.DrawImage(PicSt2_Zak12_Robo0_4.Image, ch_Teki1_1_Px(ti1_1) - 225 - ch_Jiki1_1_Shot1_1_MAX + 90 - 9 * ch_Teki1_1_Rt1_2(ti1_1) + 299 + 10, ch_Teki1_1_Py(ti1_1) - 127 - ch_Teki1_1_Bakuhatuen1_1_0_MAX - 154, 500, 300)
         End If
         ' Front copies of the first two rear parts, with their rotation signs swapped.
+        CanvasG2D1.Dispose()
+        atg.Dispose()
         atg = New Drawing2D.Matrix
         atg.RotateAt(0 - ch_Teki1_1_Rtk1_2(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 225 + 80 - 209 + 350, ch_Teki1_1_Py(ti1_1) - 127 + 146 + 113 - 41 - 3 * ch_Teki1_1_Rtk1_2(ti1_1) + 50))
         CanvasG2D1 = Graphics.FromImage(CanvasWork)
@@ -102,11 +118,15 @@ Partial Public Class Form1
         CanvasG2D1.DrawImage(PicZak4_Robo0_5_Bkf01.Image, ch_Teki1_1_Px(ti1_1) - 225 + 80 + 355, ch_Teki1_1_Py(ti1_1) - 127 + 146 - 41 - 4 * ch_Teki1_1_Rtk1_2(ti1_1) + 139, 210 - 21 * ch_Teki1_1_BkfCnt1_1(ti1_1), 36)
         CanvasG2D1.DrawImage(PicZak4_Robo0_5_Bkf00.Image, ch_Teki1_1_Px(ti1_1) - 225 + 80 + 446, CInt(ch_Teki1_1_Py(ti1_1) - 127 + 146 - 41 - 4 * ch_Teki1_1_Rtk1_2(ti1_1) + 203 + 5.5 * ch_Teki1_1_BkfCnt1_1(ti1_1)), 310 - 31 * ch_Teki1_1_BkfCnt1_1(ti1_1), 110 - 11 * ch_Teki1_1_BkfCnt1_1(ti1_1))
         CanvasG2D1.DrawImage(PicSt2_Zak12_Robo0_5.Image, ch_Teki1_1_Px(ti1_1) - 225 + 80, ch_Teki1_1_Py(ti1_1) - 127 + 146 - 41 - 4 * ch_Teki1_1_Rtk1_2(ti1_1), 500, 300)
+        CanvasG2D1.Dispose()
+        atg.Dispose()
         atg = New Drawing2D.Matrix
         atg.RotateAt(ch_Teki1_1_Rtk1_2(ti1_1), New Point(ch_Teki1_1_Px(ti1_1) - 225 + 80 - 209 + 350, ch_Teki1_1_Py(ti1_1) - 127 + 146 + 113 - 41 - 3 * ch_Teki1_1_Rtk1_2(ti1_1) + 50))
         CanvasG2D1 = Graphics.FromImage(CanvasWork)
         CanvasG2D1.Transform = atg
         CanvasG2D1.DrawImage(PicSt2_Zak12_Robo0_6.Image, ch_Teki1_1_Px(ti1_1) - 225 + 80 - 209, ch_Teki1_1_Py(ti1_1) - 127 + 146 + 113 - 41 - 3 * ch_Teki1_1_Rtk1_2(ti1_1), 350, 100)
+        CanvasG2D1.Dispose()
+        atg.Dispose()
     End Sub
 
 End Class
