@@ -12,6 +12,7 @@ Partial Public Class Form1
     ''' sprite set a slot uses.
     ''' </summary>
     Private Sub DisplayTeki1_1_StNo1(ByVal CanvasWork As Bitmap)
+        Dim g0 As Graphics = Graphics.FromImage(CanvasWork)
         ' For any other stage number nothing is drawn and no explosion advances.
         If m_Back_No = 1 Then
             ' Bounds are inclusive, so every per-slot array needs at least ch_Teki1_1_MAX + 1
@@ -32,6 +33,8 @@ Partial Public Class Form1
                             ' Width is 10 px per count, e.g. 30 px at count 3.
                             g.DrawImage(PicZak1_Bkf00.Image, ch_Teki1_1_Px(i) - 15 + 45, ch_Teki1_1_Py(i) - 10 + 28, 10 * ch_Teki1_1_BkfCnt1_1(i), 9)
                             g.DrawImage(PicZak1.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 10, 60, 50)
+                            g.Dispose()
+                            mat.Dispose()
                         End If
                         If i >= 3 And i <= 5 Then
                             Dim mat As New Drawing2D.Matrix
@@ -42,6 +45,8 @@ Partial Public Class Form1
                             g.Transform = mat
                             g.DrawImage(PicZak1_Bkf00.Image, ch_Teki1_1_Px(i) - 15 + 45, ch_Teki1_1_Py(i) - 10 + 28, 10 * ch_Teki1_1_BkfCnt1_1(i), 9)
                             g.DrawImage(PicZak3.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 10, 60, 50)
+                            g.Dispose()
+                            mat.Dispose()
                         End If
                         If i >= 6 And i <= 8 Then
                             Dim mat As New Drawing2D.Matrix
@@ -50,32 +55,34 @@ Partial Public Class Form1
                             g.Transform = mat
                             g.DrawImage(PicZak1_Bkf00.Image, ch_Teki1_1_Px(i) - 15 + 45, ch_Teki1_1_Py(i) - 10 + 28, 10 * ch_Teki1_1_BkfCnt1_1(i), 9)
                             g.DrawImage(PicZak2.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 10, 60, 50)
+                            g.Dispose()
+                            mat.Dispose()
                         End If
                         If i >= 9 And i <= 11 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4_Bkf01.Image, ch_Teki1_1_Px(i) - 30 + 70, ch_Teki1_1_Py(i) - 35 + 43, 7 * ch_Teki1_1_BkfCnt1_1(i), 10)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4_Bkf00.Image, ch_Teki1_1_Px(i) - 30 + 75, ch_Teki1_1_Py(i) - 35 + 7, 9 * ch_Teki1_1_BkfCnt1_1(i), 14)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4.Image, ch_Teki1_1_Px(i) - 30, ch_Teki1_1_Py(i) - 35, 90, 70)
+                            g0.DrawImage(PicZak4_Bkf01.Image, ch_Teki1_1_Px(i) - 30 + 70, ch_Teki1_1_Py(i) - 35 + 43, 7 * ch_Teki1_1_BkfCnt1_1(i), 10)
+                            g0.DrawImage(PicZak4_Bkf00.Image, ch_Teki1_1_Px(i) - 30 + 75, ch_Teki1_1_Py(i) - 35 + 7, 9 * ch_Teki1_1_BkfCnt1_1(i), 14)
+                            g0.DrawImage(PicZak4.Image, ch_Teki1_1_Px(i) - 30, ch_Teki1_1_Py(i) - 35, 90, 70)
                         End If
                         If i >= 12 And i <= 17 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak1_Bkf00.Image, ch_Teki1_1_Px(i) - 15 + 45, ch_Teki1_1_Py(i) - 10 + 28, 10 * ch_Teki1_1_BkfCnt1_1(i), 9)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak2.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 10, 60, 50)
+                            g0.DrawImage(PicZak1_Bkf00.Image, ch_Teki1_1_Px(i) - 15 + 45, ch_Teki1_1_Py(i) - 10 + 28, 10 * ch_Teki1_1_BkfCnt1_1(i), 9)
+                            g0.DrawImage(PicZak2.Image, ch_Teki1_1_Px(i) - 15, ch_Teki1_1_Py(i) - 10, 60, 50)
                         End If
                         If i >= 18 And i <= 24 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak7_Bkf00.Image, ch_Teki1_1_Px(i) - 25 + 67, ch_Teki1_1_Py(i) - 15 + 17, 90 * ch_Teki1_1_BkfCnt1_1(i), 38)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak7.Image, ch_Teki1_1_Px(i) - 25, ch_Teki1_1_Py(i) - 15, 80, 60)
+                            g0.DrawImage(PicZak7_Bkf00.Image, ch_Teki1_1_Px(i) - 25 + 67, ch_Teki1_1_Py(i) - 15 + 17, 90 * ch_Teki1_1_BkfCnt1_1(i), 38)
+                            g0.DrawImage(PicZak7.Image, ch_Teki1_1_Px(i) - 25, ch_Teki1_1_Py(i) - 15, 80, 60)
                         End If
                         If i >= 25 And i <= 28 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak12_Bkf00.Image, ch_Teki1_1_Px(i) - 55 + 127, ch_Teki1_1_Py(i) - 35 + 33, 11 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_MAX)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak12.Image, ch_Teki1_1_Px(i) - 55, ch_Teki1_1_Py(i) - 35, 140, 100)
+                            g0.DrawImage(PicZak12_Bkf00.Image, ch_Teki1_1_Px(i) - 55 + 127, ch_Teki1_1_Py(i) - 35 + 33, 11 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_MAX)
+                            g0.DrawImage(PicZak12.Image, ch_Teki1_1_Px(i) - 55, ch_Teki1_1_Py(i) - 35, 140, 100)
                         End If
                         If i = 29 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_Bkf01.Image, ch_Teki1_1_Px(i) - 185 + 328, ch_Teki1_1_Py(i) - 135 + 109, 21 * ch_Teki1_1_BkfCnt1_1(i), 38)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_Bkf00.Image, ch_Teki1_1_Px(i) - 185 + 371, ch_Teki1_1_Py(i) - 135 + 31, 24 * ch_Teki1_1_BkfCnt1_1(i), 42)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1.Image, ch_Teki1_1_Px(i) - 185, ch_Teki1_1_Py(i) - 135, 400, 300)
+                            g0.DrawImage(PicBoss1_Bkf01.Image, ch_Teki1_1_Px(i) - 185 + 328, ch_Teki1_1_Py(i) - 135 + 109, 21 * ch_Teki1_1_BkfCnt1_1(i), 38)
+                            g0.DrawImage(PicBoss1_Bkf00.Image, ch_Teki1_1_Px(i) - 185 + 371, ch_Teki1_1_Py(i) - 135 + 31, 24 * ch_Teki1_1_BkfCnt1_1(i), 42)
+                            g0.DrawImage(PicBoss1.Image, ch_Teki1_1_Px(i) - 185, ch_Teki1_1_Py(i) - 135, 400, 300)
                         End If
                         If i >= 30 And i <= 37 Then
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak12_Bkf00.Image, ch_Teki1_1_Px(i) - 55 + 127, ch_Teki1_1_Py(i) - 35 + 33, 90 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_MAX)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak12.Image, ch_Teki1_1_Px(i) - 55, ch_Teki1_1_Py(i) - 35, 140, 100)
+                            g0.DrawImage(PicZak12_Bkf00.Image, ch_Teki1_1_Px(i) - 55 + 127, ch_Teki1_1_Py(i) - 35 + 33, 90 * ch_Teki1_1_BkfCnt1_1(i), ch_Teki1_1_MAX)
+                            g0.DrawImage(PicZak12.Image, ch_Teki1_1_Px(i) - 55, ch_Teki1_1_Py(i) - 35, 140, 100)
 
                         End If
                         ' Slots 38 to 41 are the boss built from parts, drawn back to front, so
@@ -86,14 +93,14 @@ Partial Public Class Form1
                             ' Two copies of the same strip sit one above the other, 147 px apart,
                             ' and move 2 * Rt1_10 px in opposite directions. At Rt1_10 = 5 the
                             ' upper one is 10 px left and the lower one 10 px right.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_2_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 183 + 222 - 2 * ch_Teki1_1_Rt1_10(i), ch_Teki1_1_Py(i) - 132), New Size(608, 147)), New Rectangle(New Point(0, 0), New Size(608, 147)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_2_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 183 + 222 + 2 * ch_Teki1_1_Rt1_10(i), ch_Teki1_1_Py(i) - 132 + 147), New Size(608, 147)), New Rectangle(New Point(0, 0), New Size(608, 147)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_2_4.Image, ch_Teki1_1_Px(i) - 183 - 235 - 2 * ch_Teki1_1_Rt1_10(i), ch_Teki1_1_Py(i) - 129, 700, 288)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_2_3.Image, ch_Teki1_1_Px(i) - 183 + 297, ch_Teki1_1_Py(i) - 152, 334, 334)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_2_2.Image, ch_Teki1_1_Px(i) - 183 + 186, ch_Teki1_1_Py(i) - 125, 500, 280)
+                            g0.DrawImage(PicBoss1_2_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 183 + 222 - 2 * ch_Teki1_1_Rt1_10(i), ch_Teki1_1_Py(i) - 132), New Size(608, 147)), New Rectangle(New Point(0, 0), New Size(608, 147)), GraphicsUnit.Pixel)
+                            g0.DrawImage(PicBoss1_2_5.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 183 + 222 + 2 * ch_Teki1_1_Rt1_10(i), ch_Teki1_1_Py(i) - 132 + 147), New Size(608, 147)), New Rectangle(New Point(0, 0), New Size(608, 147)), GraphicsUnit.Pixel)
+                            g0.DrawImage(PicBoss1_2_4.Image, ch_Teki1_1_Px(i) - 183 - 235 - 2 * ch_Teki1_1_Rt1_10(i), ch_Teki1_1_Py(i) - 129, 700, 288)
+                            g0.DrawImage(PicBoss1_2_3.Image, ch_Teki1_1_Px(i) - 183 + 297, ch_Teki1_1_Py(i) - 152, 334, 334)
+                            g0.DrawImage(PicBoss1_2_2.Image, ch_Teki1_1_Px(i) - 183 + 186, ch_Teki1_1_Py(i) - 125, 500, 280)
                             ' The 176 x 40 source is stretched to 24 * count px wide, so the flame
                             ' length follows the count.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_2_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 235 + 480, ch_Teki1_1_Py(i) - 284 - 2 * ch_Teki1_1_Rt1_10(i) + 31), New Size(24 * ch_Teki1_1_BkfCnt1_1(i), 40)), New Rectangle(New Point(0, 0), New Size(176, 40)), GraphicsUnit.Pixel)
+                            g0.DrawImage(PicBoss1_2_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 235 + 480, ch_Teki1_1_Py(i) - 284 - 2 * ch_Teki1_1_Rt1_10(i) + 31), New Size(24 * ch_Teki1_1_BkfCnt1_1(i), 40)), New Rectangle(New Point(0, 0), New Size(176, 40)), GraphicsUnit.Pixel)
                             Dim mat1 As New Drawing2D.Matrix
                             ' Pivot is 20 px below the flame's top, at the middle of its 40 px
                             ' height, so the flame tilts -20 degrees about its own base.
@@ -104,15 +111,15 @@ Partial Public Class Form1
                             ' Upper half of the image (source rows 0 to 298) rises by 2 * Rt1_10.
                             ' The lower half is drawn below from source row 299 and drops by the
                             ' same amount, so the two halves open apart.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 235, ch_Teki1_1_Py(i) - 284 - 2 * ch_Teki1_1_Rt1_10(i)), New Size(500, 299)), New Rectangle(New Point(0, 0), New Size(500, 299)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_2_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 235 + 480, ch_Teki1_1_Py(i) - 284 + 299 + 2 * ch_Teki1_1_Rt1_10(i) + 228), New Size(24 * ch_Teki1_1_BkfCnt1_1(i), 40)), New Rectangle(New Point(0, 0), New Size(176, 40)), GraphicsUnit.Pixel)
+                            g0.DrawImage(PicBoss1_2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 235, ch_Teki1_1_Py(i) - 284 - 2 * ch_Teki1_1_Rt1_10(i)), New Size(500, 299)), New Rectangle(New Point(0, 0), New Size(500, 299)), GraphicsUnit.Pixel)
+                            g0.DrawImage(PicBoss1_2_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 235 + 480, ch_Teki1_1_Py(i) - 284 + 299 + 2 * ch_Teki1_1_Rt1_10(i) + 228), New Size(24 * ch_Teki1_1_BkfCnt1_1(i), 40)), New Rectangle(New Point(0, 0), New Size(176, 40)), GraphicsUnit.Pixel)
                             Dim mat2 As New Drawing2D.Matrix
                             ' Same pivot rule as the upper flame, tilted the opposite way.
                             mat2.RotateAt(20, New Point(ch_Teki1_1_Px(i) - 235 + 480, ch_Teki1_1_Py(i) - 284 + 299 + 2 * ch_Teki1_1_Rt1_10(i) + 228 + 20))
                             Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
                             g2.Transform = mat2
                             g2.DrawImage(PicBoss1_2_0_Bkf00.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 235 + 480, ch_Teki1_1_Py(i) - 284 + 299 + 2 * ch_Teki1_1_Rt1_10(i) + 228), New Size(19 * ch_Teki1_1_BkfCnt1_1(i), 40)), New Rectangle(New Point(0, 0), New Size(176, 40)), GraphicsUnit.Pixel)
-                            Graphics.FromImage(CanvasWork).DrawImage(PicBoss1_2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 235, ch_Teki1_1_Py(i) - 284 + 299 + 2 * ch_Teki1_1_Rt1_10(i)), New Size(500, 299)), New Rectangle(New Point(0, 299), New Size(500, 299)), GraphicsUnit.Pixel)
+                            g0.DrawImage(PicBoss1_2_1.Image, New Rectangle(New Point(ch_Teki1_1_Px(i) - 235, ch_Teki1_1_Py(i) - 284 + 299 + 2 * ch_Teki1_1_Rt1_10(i)), New Size(500, 299)), New Rectangle(New Point(0, 299), New Size(500, 299)), GraphicsUnit.Pixel)
                             Dim mat3 As New Drawing2D.Matrix
                             ' Core turns by 1.5 * Rt1_10 degrees, e.g. 15 degrees at Rt1_10 = 10.
                             ' Both flames share g3 so they turn with it.
@@ -122,6 +129,12 @@ Partial Public Class Form1
                             g3.DrawImage(PicBoss1_2_0_Bkf00.Image, ch_Teki1_1_Px(i) - 183 + 370, ch_Teki1_1_Py(i) - 5 - 96, 19 * ch_Teki1_1_BkfCnt1_1(i), 40)
                             g3.DrawImage(PicBoss1_2_0_Bkf00.Image, ch_Teki1_1_Px(i) - 183 + 370, ch_Teki1_1_Py(i) - 5 + 96, 19 * ch_Teki1_1_BkfCnt1_1(i), 40)
                             g3.DrawImage(PicBoss1_2_0.Image, ch_Teki1_1_Px(i) - 183, ch_Teki1_1_Py(i) - 129, 396, 288)
+                            g1.Dispose()
+                            mat1.Dispose()
+                            g2.Dispose()
+                            mat2.Dispose()
+                            g3.Dispose()
+                            mat3.Dispose()
                         End If
                         ' Slots 42 to 46 are the walking robot.
                         If i >= 42 And i <= 46 Then
@@ -172,8 +185,10 @@ Partial Public Class Form1
                                 ' toward it. Y moves down by 7.4 * count, half the height lost, so
                                 ' it stays centred vertically.
                                 g7.DrawImage(PicZak4_Robo0_0_Bd00.Image, ch_Teki1_1_Px(i) - 225 + 47 - 500 + 50 * ch_Teki1_1_BkfCnt1_1(i), CInt(ch_Teki1_1_Py(i) - 127 + 225 - 74 + 7.4 * ch_Teki1_1_BkfCnt1_1(i)), 500 - 50 * ch_Teki1_1_BkfCnt1_1(i), CInt(148 - 14.8 * ch_Teki1_1_BkfCnt1_1(i)))
+                                g7.Dispose()
+                                mat7.Dispose()
                             End If
-                            Graphics.FromImage(CanvasWork).DrawImage(PicZak4_Robo0_0.Image, ch_Teki1_1_Px(i) - 225, ch_Teki1_1_Py(i) - 127, 480, 284)
+                            g0.DrawImage(PicZak4_Robo0_0.Image, ch_Teki1_1_Px(i) - 225, ch_Teki1_1_Py(i) - 127, 480, 284)
                             Dim mat5 As New Drawing2D.Matrix
                             mat5.RotateAt(0 - ch_Teki1_1_Rtk1_2(i), New Point(ch_Teki1_1_Px(i) - 225 + 333, ch_Teki1_1_Py(i) - 127 + 123 + 42))
                             Dim g5 As Graphics = Graphics.FromImage(CanvasWork)
@@ -193,6 +208,14 @@ Partial Public Class Form1
                                 g6.DrawImage(PicZak4_Robo0_4_Bkf00.Image, ch_Teki1_1_Px(i) - 225 - ch_Jiki1_1_Shot1_1_MAX + 90 - 9 * ch_Teki1_1_Rt1_2(i) + 299 + 468, CInt(ch_Teki1_1_Py(i) - 127 - ch_Teki1_1_Bakuhatuen1_1_0_MAX - 154 + 2 + 4.9 * ch_Teki1_1_BkfCnt1_1(i)), 350 - 35 * ch_Teki1_1_BkfCnt1_1(i), CInt(98 - 9.8 * ch_Teki1_1_BkfCnt1_1(i)))
                                 g6.DrawImage(PicZak4_Robo0_4.Image, ch_Teki1_1_Px(i) - 225 - ch_Jiki1_1_Shot1_1_MAX + 90 - 9 * ch_Teki1_1_Rt1_2(i) + 299 + 10, ch_Teki1_1_Py(i) - 127 - ch_Teki1_1_Bakuhatuen1_1_0_MAX - 154, 500, 300)
                             End If
+                            g3.Dispose()
+                            mat3.Dispose()
+                            g4.Dispose()
+                            mat4.Dispose()
+                            g5.Dispose()
+                            mat5.Dispose()
+                            g6.Dispose()
+                            mat6.Dispose()
                         End If
                         ' The last slot is drawn by its own routine after the same two updates.
                         If i = ch_Teki1_1_MAX Then
@@ -226,6 +249,7 @@ Partial Public Class Form1
                 End If
             Next i
         End If
+        g0.Dispose()
     End Sub
 
 End Class
