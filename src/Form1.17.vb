@@ -8,6 +8,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DisplayTeki1_1_Bakuhatuen1_1_0(ByVal CanvasWork As Bitmap)
 
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         For i As Integer = 0 To ch_Teki1_1_MAX
             For j As Integer = 0 To ch_Teki1_1_Bakuhatuen1_1_0_MAX
                 If ch_Teki1_1_Bakuhatuen1_1_0_active(i, j) = 1 Then
@@ -17,7 +18,7 @@ Partial Public Class Form1
                         ' point and cut from the 80-wide source cell 1, 2, 3 or 5.
                         If ch_Teki1_1_BonBon_Cnt(i) >= 1 And ch_Teki1_1_BonBon_Cnt(i) <= 11 Then
                             If j >= 0 And j <= 15 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, _
+                                g.DrawImage(PicZbak5b_y.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10), _
                                  New Size(20, 20)), _
                                  New Rectangle(New Point(1 * 80, 0), _
@@ -25,7 +26,7 @@ Partial Public Class Form1
                                  GraphicsUnit.Pixel)
                             End If
                             If j >= 16 And j <= 31 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, _
+                                g.DrawImage(PicZbak5b_y.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20), _
                                  New Size(40, 40)), _
                                  New Rectangle(New Point(2 * 80, 0), _
@@ -33,7 +34,7 @@ Partial Public Class Form1
                                  GraphicsUnit.Pixel)
                             End If
                             If j >= 32 And j <= 47 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, _
+                                g.DrawImage(PicZbak5b.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30), _
                                  New Size(60, 60)), _
                                  New Rectangle(New Point(3 * 80, 0), _
@@ -41,7 +42,7 @@ Partial Public Class Form1
                                  GraphicsUnit.Pixel)
                             End If
                             If j >= 48 And j <= 55 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, _
+                                g.DrawImage(PicZbak5b_y.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), _
                                  New Size(80, 80)), _
                                  New Rectangle(New Point(5 * 80, 0), _
@@ -49,7 +50,7 @@ Partial Public Class Form1
                                  GraphicsUnit.Pixel)
                             End If
                             If j >= ch_Teki1_1_MAX And j <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, _
+                                g.DrawImage(PicZbak5b.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40, ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40), _
                                  New Size(80, 80)), _
                                  New Rectangle(New Point(5 * 80, 0), _
@@ -63,7 +64,7 @@ Partial Public Class Form1
                         ' 10 by 10 at x - 5, y - 5.
                         If ch_Teki1_1_BonBon_Cnt(i) >= 12 And ch_Teki1_1_BonBon_Cnt(i) <= 22 Then
                             If j >= 0 And j <= 15 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, _
+                                g.DrawImage(PicZbak5b_y.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12), _
                                                          ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 10 + (ch_Teki1_1_BonBon_Cnt(i) - 12)), _
                                                New Size(20 - 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 20 - 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), _
@@ -72,7 +73,7 @@ Partial Public Class Form1
                                  GraphicsUnit.Pixel)
                             End If
                             If j >= 16 And j <= 31 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, _
+                                g.DrawImage(PicZbak5b_y.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12), _
                                                          ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 20 + 2 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), _
                                                New Size(40 - 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 40 - 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), _
@@ -81,7 +82,7 @@ Partial Public Class Form1
                                  GraphicsUnit.Pixel)
                             End If
                             If j >= 32 And j <= 47 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, _
+                                g.DrawImage(PicZbak5b.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i) - 12), _
                                                          ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 30 + 3 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), _
                                                New Size(60 - 6 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 60 - 6 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), _
@@ -90,7 +91,7 @@ Partial Public Class Form1
                                  GraphicsUnit.Pixel)
                             End If
                             If j >= 48 And j <= 55 Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b_y.Image, _
+                                g.DrawImage(PicZbak5b_y.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), _
                                                          ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), _
                                                New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), _
@@ -99,7 +100,7 @@ Partial Public Class Form1
                                  GraphicsUnit.Pixel)
                             End If
                             If j >= ch_Teki1_1_MAX And j <= ch_Teki1_1_Bakuhatuen1_1_0_MAX Then
-                                Graphics.FromImage(CanvasWork).DrawImage(PicZbak5b.Image, _
+                                g.DrawImage(PicZbak5b.Image, _
                                  New Rectangle(New Point(ch_Teki1_1_Bakuhatuen1_1_0_x(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12), _
                                                          ch_Teki1_1_Bakuhatuen1_1_0_y(i, j) - 40 + 4 * (ch_Teki1_1_BonBon_Cnt(i) - 12)), _
                                                New Size(80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12), 80 - 8 * (ch_Teki1_1_BonBon_Cnt(i) - 12))), _
@@ -112,6 +113,7 @@ Partial Public Class Form1
                 End If
             Next
         Next
+        g.Dispose()
 
     End Sub
     ''' <summary>
@@ -369,6 +371,8 @@ Partial Public Class Form1
                                      New Size(42, 16)), _
                                      GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -393,6 +397,8 @@ Partial Public Class Form1
                                     New Rectangle(New Point(0 * 40, 0), _
                                     New Size(40, 14)), _
                                     GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
