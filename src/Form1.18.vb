@@ -107,6 +107,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = graphicsMatrix
                         g.DrawImage(PicZak1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(i0, i1) - 16, ch_Teki1_1_C_V1_Val0_0_0_y(i0, i1) - 6), New Size(32, 12)), New Rectangle(New Point(0, 0), New Size(32, 12)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        graphicsMatrix.Dispose()
                     End If
                 Next i1
             Next i0
@@ -120,6 +122,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = graphicsMatrix
                         g.DrawImage(PicZak1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(i0, i1) - 16, ch_Teki1_1_C_V1_Val0_0_0_y(i0, i1) - 6), New Size(32, 12)), New Rectangle(New Point(0, 0), New Size(32, 12)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        graphicsMatrix.Dispose()
                     End If
                 Next i1
             Next i0
@@ -134,6 +138,8 @@ Partial Public Class Form1
                         g.Transform = graphicsMatrix
                         ' Rows 12 to 17 use a 32 × 14 sprite, centred with a -16, -7 offset.
                         If i0 >= 12 And i0 <= 17 Then g.DrawImage(PicZak2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(i0, i1) - 16, ch_Teki1_1_C_V1_Val0_0_0_y(i0, i1) - 7), New Size(32, 14)), New Rectangle(New Point(0, 0), New Size(32, 14)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        graphicsMatrix.Dispose()
                     End If
                 Next i1
             Next i0
@@ -150,6 +156,8 @@ Partial Public Class Form1
                         g.Transform = graphicsMatrix
                         ' The stage 2 sprite is 38 × 16, centred with a -19, -8 offset.
                         g.DrawImage(PicZak1_1_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_C_V1_Val0_0_0_x(i0, i1) - 19, ch_Teki1_1_C_V1_Val0_0_0_y(i0, i1) - 8), New Size(38, 16)), New Rectangle(New Point(0, 0), New Size(38, 16)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        graphicsMatrix.Dispose()
                     End If
                 Next i1
             Next i0
