@@ -36,6 +36,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak1_Val02.Image _
                             , New Rectangle(New Point(CInt(ch_Teki1_1_D_V1_Val0_0_0_x(i, j) - 16), CInt(ch_Teki1_1_D_V1_Val0_0_0_y(i, j) - 5)), New Size(32, 10)) _
                             , New Rectangle(New Point(0, 0), New Size(32, 10)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next j
@@ -55,6 +57,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak12_Val02.Image _
                             , New Rectangle(New Point(CInt(ch_Teki1_1_D_V1_Val0_0_0_x(i, j) - 19), CInt(ch_Teki1_1_D_V1_Val0_0_0_y(i, j) - 8)), New Size(38, 16)) _
                             , New Rectangle(New Point(0, 0), New Size(38, 16)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
 
@@ -74,6 +78,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak4_Robo0_3_Val05.Image _
                             , New Rectangle(New Point(CInt(ch_Teki1_1_D_V1_Val0_0_0_x(i, j) - 40), CInt(ch_Teki1_1_D_V1_Val0_0_0_y(i, j) - 30)), New Size(80, 60)) _
                         , New Rectangle(New Point(0, 0), New Size(80, 60)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next j
@@ -96,6 +102,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak1_1_1_Val00.Image _
                             , New Rectangle(New Point(CInt(ch_Teki1_1_D_V1_Val0_0_0_x(i, j) - 16), CInt(ch_Teki1_1_D_V1_Val0_0_0_y(i, j) - 7)), New Size(32, 14)) _
                             , New Rectangle(New Point(0, 0), New Size(32, 14)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next j
@@ -114,6 +122,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak4_Robo0_3_Val05.Image _
                             , New Rectangle(New Point(CInt(ch_Teki1_1_D_V1_Val0_0_0_x(i, j) - 40), CInt(ch_Teki1_1_D_V1_Val0_0_0_y(i, j) - 30)), New Size(80, 60)) _
                         , New Rectangle(New Point(0, 0), New Size(80, 60)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next j
@@ -353,6 +363,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak4_Robo0_3_Val05.Image _
                             , New Rectangle(New Point(CInt(ch_Teki1_1_MJ_D_V1_Val0_0_0_x(i, j) - 40), CInt(ch_Teki1_1_MJ_D_V1_Val0_0_0_y(i, j) - 30)), New Size(80, 60)) _
                             , New Rectangle(New Point(0, 0), New Size(80, 60)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next j
@@ -374,6 +386,8 @@ Partial Public Class Form1
                         g.DrawImage(PicZak4_Robo0_3_Val05.Image _
                             , New Rectangle(New Point(CInt(ch_Teki1_1_MJ_D_V1_Val0_0_0_x(i, j) - 40), CInt(ch_Teki1_1_MJ_D_V1_Val0_0_0_y(i, j) - 30)), New Size(80, 60)) _
                             , New Rectangle(New Point(0, 0), New Size(80, 60)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
 
                     End If
                 Next j
