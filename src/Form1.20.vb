@@ -87,6 +87,8 @@ Partial Public Class Form1
                             PicZak4_Robo0_4_Val03.Image, _
                             New Rectangle(New Point(ch_Teki1_1_U_V2_Val0_0_0_x(ie0, ie1) - 23, ch_Teki1_1_U_V2_Val0_0_0_y(ie0, ie1) - 9), New Size(46, 18)), _
                             New Rectangle(New Point(0, 0), New Size(46, 18)), GraphicsUnit.Pixel)
+                        gra1.Dispose()
+                        myMatrix1.Dispose()
                         '-------------------------------------------
                     End If
                 Next
@@ -105,6 +107,8 @@ Partial Public Class Form1
                             PicZak4_Robo0_4_Val05.Image, _
                             New Rectangle(New Point(ch_Teki1_1_U_V2_Val0_0_0_x(ie0, ie1) - 28, ch_Teki1_1_U_V2_Val0_0_0_y(ie0, ie1) - 10), New Size(ch_Teki1_1_MAX, 20)), _
                             New Rectangle(New Point(0, 0), New Size(ch_Teki1_1_MAX, 20)), GraphicsUnit.Pixel)
+                        gra1.Dispose()
+                        myMatrix1.Dispose()
                         '-------------------------------------------
                     End If
                 Next
@@ -342,6 +346,8 @@ Partial Public Class Form1
                             PicZak4_Robo0_4_Val03.Image, _
                             New Rectangle(New Point(ch_Teki1_1_MJ_U_V2_Val0_0_0_x(ie0, ie1) - 23, ch_Teki1_1_MJ_U_V2_Val0_0_0_y(ie0, ie1) - 9), New Size(46, 18)), _
                             New Rectangle(New Point(0, 0), New Size(46, 18)), GraphicsUnit.Pixel)
+                        gra1.Dispose()
+                        myMatrix1.Dispose()
                         '-------------------------------------------
                     End If
                 Next
@@ -362,6 +368,8 @@ Partial Public Class Form1
                             PicZak4_Robo0_4_Val05.Image, _
                             New Rectangle(New Point(ch_Teki1_1_MJ_U_V2_Val0_0_0_x(ie0, ie1) - 28, ch_Teki1_1_MJ_U_V2_Val0_0_0_y(ie0, ie1) - 10), New Size(ch_Teki1_1_MAX, 20)), _
                             New Rectangle(New Point(0, 0), New Size(ch_Teki1_1_MAX, 20)), GraphicsUnit.Pixel)
+                        gra1.Dispose()
+                        myMatrix1.Dispose()
                         '-------------------------------------------
                     End If
                 Next
