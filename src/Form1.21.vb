@@ -100,6 +100,8 @@ Partial Public Class Form1
                         ' The 28 × 14 destination is offset by half its size so the sprite's
                         ' centre sits on the rotation pivot.
                         g2.DrawImage(PicZak7_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_D_V2_Val0_0_0_x(i, j) - 14), CInt(ch_Teki1_1_D_V2_Val0_0_0_y(i, j) - 7)), New Size(28, 14)), New Rectangle(0, 0, 28, 14), GraphicsUnit.Pixel)
+                        g2.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -111,6 +113,8 @@ Partial Public Class Form1
                         Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
                         g2.Transform = matrix
                         g2.DrawImage(PicZak4_Robo0_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_D_V2_Val0_0_0_x(i, j) - 29), CInt(ch_Teki1_1_D_V2_Val0_0_0_y(i, j) - 10)), New Size(58, 20)), New Rectangle(0, 0, 58, 20), GraphicsUnit.Pixel)
+                        g2.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -124,6 +128,8 @@ Partial Public Class Form1
                         Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
                         g2.Transform = matrix
                         g2.DrawImage(PicSt2_Sfs0_2_Val03.Image, New Rectangle(New Point(CInt(ch_Teki1_1_D_V2_Val0_0_0_x(i, j) - 21), CInt(ch_Teki1_1_D_V2_Val0_0_0_y(i, j) - 9)), New Size(42, 18)), New Rectangle(0, 0, 42, 18), GraphicsUnit.Pixel)
+                        g2.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
@@ -330,6 +336,8 @@ Partial Public Class Form1
                         Dim g2 As Graphics = Graphics.FromImage(CanvasWork)
                         g2.Transform = matrix
                         g2.DrawImage(PicZak4_Robo0_6_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_D_V2_Val0_0_0_x(i, j) - 29), CInt(ch_Teki1_1_MJ_D_V2_Val0_0_0_y(i, j) - 10)), New Size(58, 20)), New Rectangle(0, 0, 58, 20), GraphicsUnit.Pixel)
+                        g2.Dispose()
+                        matrix.Dispose()
                     End If
                 Next j
             Next i
