@@ -133,6 +133,8 @@ Partial Public Class Form1
                         ' Only the top-left 42 × 16 of the picture is drawn, centred on (x, y);
                         ' the offsets 21 and 8 are half of 42 and 16.
                         g.DrawImage(PicZak4_Robo0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_AS_D_V2_Val0_0_0_x(i, j) - 21), CInt(ch_Teki1_1_AS_D_V2_Val0_0_0_y(i, j) - 8)), New Size(42, 16)), New Rectangle(New Point(0, 0), New Size(42, 16)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -147,6 +149,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicZak4_Robo0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_AS_D_V2_Val0_0_0_x(i, j) - 21), CInt(ch_Teki1_1_AS_D_V2_Val0_0_0_y(i, j) - 8)), New Size(42, 16)), New Rectangle(New Point(0, 0), New Size(42, 16)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -355,6 +359,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicZak4_Robo0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_AS_D_V2_Val0_0_0_x(i, j) - 21), CInt(ch_Teki1_1_MJ_AS_D_V2_Val0_0_0_y(i, j) - 8)), New Size(42, 16)), New Rectangle(New Point(0, 0), New Size(42, 16)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
@@ -369,6 +375,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = mtx
                         g.DrawImage(PicZak4_Robo0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_AS_D_V2_Val0_0_0_x(i, j) - 21), CInt(ch_Teki1_1_MJ_AS_D_V2_Val0_0_0_y(i, j) - 8)), New Size(42, 16)), New Rectangle(New Point(0, 0), New Size(42, 16)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mtx.Dispose()
                     End If
                 Next
             Next
