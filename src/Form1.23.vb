@@ -297,6 +297,8 @@ Partial Public Class Form1
                         ' The 34 by 12 sprite is offset by half its size so it is centred on the
                         ' bullet's position.
                         Canvas.DrawImage(PicZak4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_U_V3_Val0_0_0_x(ie0, ie1) - 17, ch_Teki1_1_U_V3_Val0_0_0_y(ie0, ie1) - 6), New Size(34, 12)), New Rectangle(New Point(0, 0), New Size(34, 12)), GraphicsUnit.Pixel)
+                        Canvas.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -316,6 +318,8 @@ Partial Public Class Form1
                         If ie0 >= 30 And ie0 <= 33 Then
                             Canvas.DrawImage(PicZak4_Val00.Image, New Rectangle(New Point(ch_Teki1_1_U_V3_Val0_0_0_x(ie0, ie1) - 17, ch_Teki1_1_U_V3_Val0_0_0_y(ie0, ie1) - 6), New Size(34, 12)), New Rectangle(New Point(0, 0), New Size(34, 12)), GraphicsUnit.Pixel)
                         End If
+                        Canvas.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -327,6 +331,8 @@ Partial Public Class Form1
                         Canvas = Graphics.FromImage(CanvasWork)
                         Canvas.Transform = mat
                         Canvas.DrawImage(PicBoss1_2_1_Val00.Image, New Rectangle(New Point(ch_Teki1_1_U_V3_Val0_0_0_x(ie0, ie1) - 27, ch_Teki1_1_U_V3_Val0_0_0_y(ie0, ie1) - 10), New Size(54, 20)), New Rectangle(New Point(0, 0), New Size(54, 20)), GraphicsUnit.Pixel)
+                        Canvas.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -338,6 +344,8 @@ Partial Public Class Form1
                         Canvas = Graphics.FromImage(CanvasWork)
                         Canvas.Transform = mat
                         Canvas.DrawImage(PicZak4_Robo0_3_Val03.Image, New Rectangle(New Point(ch_Teki1_1_U_V3_Val0_0_0_x(ie0, ie1) - 31, ch_Teki1_1_U_V3_Val0_0_0_y(ie0, ie1) - 11), New Size(62, 22)), New Rectangle(New Point(0, 0), New Size(62, 22)), GraphicsUnit.Pixel)
+                        Canvas.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -349,6 +357,8 @@ Partial Public Class Form1
                         Canvas = Graphics.FromImage(CanvasWork)
                         Canvas.Transform = mat
                         Canvas.DrawImage(PicZak4_Robo0_4_Val04.Image, New Rectangle(New Point(ch_Teki1_1_U_V3_Val0_0_0_x(ie0, ie1) - 25, ch_Teki1_1_U_V3_Val0_0_0_y(ie0, ie1) - 9), New Size(50, 18)), New Rectangle(New Point(0, 0), New Size(50, 18)), GraphicsUnit.Pixel)
+                        Canvas.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -363,6 +373,8 @@ Partial Public Class Form1
                         Canvas = Graphics.FromImage(CanvasWork)
                         Canvas.Transform = mat
                         Canvas.DrawImage(PicSt2_Sfs0_1_Val01.Image, New Rectangle(New Point(ch_Teki1_1_U_V3_Val0_0_0_x(ie0, ie1) - 23, ch_Teki1_1_U_V3_Val0_0_0_y(ie0, ie1) - 9), New Size(46, 18)), New Rectangle(New Point(0, 0), New Size(46, 18)), GraphicsUnit.Pixel)
+                        Canvas.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
