@@ -119,6 +119,8 @@ Partial Public Class Form1
                         (New Rectangle(New Point(ch_Teki1_1_MJ_U_V3_Val0_0_0_x(ie0, ie1) - 31, ch_Teki1_1_MJ_U_V3_Val0_0_0_y(ie0, ie1) - 11), New Size(62, 22))), _
                         (New Rectangle(New Point(0, 0), New Size(62, 22))), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        f.Dispose()
                     End If
                 Next
             Next
@@ -136,6 +138,8 @@ Partial Public Class Form1
                         (New Rectangle(New Point(ch_Teki1_1_MJ_U_V3_Val0_0_0_x(ie0, ie1) - 25, ch_Teki1_1_MJ_U_V3_Val0_0_0_y(ie0, ie1) - 9), New Size(50, 18))), _
                         (New Rectangle(New Point(0, 0), New Size(50, 18))), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        f.Dispose()
                     End If
                 Next
             Next
@@ -328,6 +332,8 @@ Partial Public Class Form1
                         (New Rectangle(New Point(ch_Teki1_1_C_V3_Val0_0_0_x(ie0, ie1) - 15, ch_Teki1_1_C_V3_Val0_0_0_y(ie0, ie1) - 6), New Size(30, 12))), _
                         (New Rectangle(New Point(0, 0), New Size(30, 12))), _
                         GraphicsUnit.Pixel)
+                        g.Dispose()
+                        f.Dispose()
                     End If
                 Next
             Next
