@@ -206,6 +206,8 @@ Partial Public Class Form1
                             New Rectangle(0, 0, 34, 12), _
                             GraphicsUnit.Pixel) 'GraphicsUnit.Pixel:ピクセル単位の座標で指定
 
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -252,6 +254,8 @@ Partial Public Class Form1
                                 New Rectangle(0, 0, 42, 14), _
                                 GraphicsUnit.Pixel) 'GraphicsUnit.Pixel:ピクセル単位の座標で指定
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -278,6 +282,8 @@ Partial Public Class Form1
                             New Rectangle(0, 0, 54, 22), _
                             GraphicsUnit.Pixel) 'GraphicsUnit.Pixel:ピクセル単位の座標で指定
 
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -315,6 +321,8 @@ Partial Public Class Form1
                                           New Size(42, 16)), _
                             New Rectangle(0, 0, 42, 16), _
                             GraphicsUnit.Pixel) 'GraphicsUnit.Pixel:ピクセル単位の座標で指定
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -348,6 +356,8 @@ Partial Public Class Form1
                                 GraphicsUnit.Pixel) 'GraphicsUnit.Pixel:ピクセル単位の座標で指定
                         End If
 
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -378,6 +388,8 @@ Partial Public Class Form1
                             New Rectangle(0, 0, 54, 22), _
                             GraphicsUnit.Pixel) 'GraphicsUnit.Pixel:ピクセル単位の座標で指定
 
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
