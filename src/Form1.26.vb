@@ -22,6 +22,8 @@ Partial Public Class Form1
                         ' The 54 × 22 sprite is offset by half its size (27, 11) so its centre
                         ' lands on the projectile position.
                         g.DrawImage(PicZak4_Robo0_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_D_V3_Val0_0_0_x(ie0, ie1) - 27), CInt(ch_Teki1_1_MJ_D_V3_Val0_0_0_y(ie0, ie1) - 11)), New Size(54, 22)), New Rectangle(New Point(0, 0), New Size(54, 22)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat_rot.Dispose()
                     End If
                 Next
             Next
@@ -38,6 +40,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = mat_rot
                         g.DrawImage(PicZak4_Robo0_6_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_D_V3_Val0_0_0_x(ie0, ie1) - 27), CInt(ch_Teki1_1_MJ_D_V3_Val0_0_0_y(ie0, ie1) - 11)), New Size(54, 22)), New Rectangle(New Point(0, 0), New Size(54, 22)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat_rot.Dispose()
                     End If
                 Next
             Next
@@ -292,6 +296,8 @@ Partial Public Class Form1
                         ' The offsets 25 and 9 are half of 50 × 18, which centres the sprite on x,
                         ' y.
                         g.DrawImage(PicZak4_Robo0_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_AS_D_V3_Val0_0_0_x(ie0, ie1) - 25), CInt(ch_Teki1_1_AS_D_V3_Val0_0_0_y(ie0, ie1) - 9)), New Size(50, 18)), New Rectangle(New Point(0, 0), New Size(50, 18)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat_rot.Dispose()
                     End If
                 Next
             Next
@@ -308,6 +314,8 @@ Partial Public Class Form1
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         g.Transform = mat_rot
                         g.DrawImage(PicZak4_Robo0_1_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_AS_D_V3_Val0_0_0_x(ie0, ie1) - 25), CInt(ch_Teki1_1_AS_D_V3_Val0_0_0_y(ie0, ie1) - 9)), New Size(50, 18)), New Rectangle(New Point(0, 0), New Size(50, 18)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat_rot.Dispose()
                     End If
                 Next
             Next
