@@ -86,6 +86,8 @@ Partial Public Class Form1
 						' The 50x18 target is shifted by half its size (-25, -9), so the sprite is
 						' centred on the RotateAt pivot.
 						objGra.DrawImage((PicZak4_Robo0_1_Val01.Image), New Rectangle(New Point(CInt(ch_Teki1_1_MJ_AS_D_V3_Val0_0_0_x(ie0, ie1) - 25), CInt(ch_Teki1_1_MJ_AS_D_V3_Val0_0_0_y(ie0, ie1) - 9)), New Size(50, 18)), New Rectangle(New Point(0, 0), New Size(50, 18)), GraphicsUnit.Pixel)
+						objGra.Dispose()
+						objMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -99,6 +101,8 @@ Partial Public Class Form1
 						objGra = Graphics.FromImage(CanvasWork)
 						objGra.Transform = objMat
 						objGra.DrawImage((PicZak4_Robo0_1_Val01.Image), New Rectangle(New Point(CInt(ch_Teki1_1_MJ_AS_D_V3_Val0_0_0_x(ie0, ie1) - 25), CInt(ch_Teki1_1_MJ_AS_D_V3_Val0_0_0_y(ie0, ie1) - 9)), New Size(50, 18)), New Rectangle(New Point(0, 0), New Size(50, 18)), GraphicsUnit.Pixel)
+						objGra.Dispose()
+						objMat.Dispose()
 					End If
 				Next 
 			Next 
@@ -263,6 +267,8 @@ Partial Public Class Form1
 						objGra = Graphics.FromImage(CanvasWork)
 						objGra.Transform = objMat
 						objGra.DrawImage((PicZak12_Val01.Image), New Rectangle(New Point(CInt(ch_Teki1_1_C_V5_Val0_0_0_x(ie0, ie1) - 16), CInt(ch_Teki1_1_C_V5_Val0_0_0_y(ie0, ie1) - 7)), New Size(32, 14)), New Rectangle(New Point(0, 0), New Size(32, 14)), GraphicsUnit.Pixel)
+						objGra.Dispose()
+						objMat.Dispose()
 					End If
 				Next 
 			Next 
