@@ -118,6 +118,8 @@ Partial Public Class Form1
                                     ch_Teki1_1_D_V5_Val0_0_0_y(i, i2) - 6), New Size(32, 12)),
                                     New Rectangle(New Point(0, 0), New Size(32, 12)),
                                     GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix.Dispose()
                     End If
                 Next
             Next
@@ -133,6 +135,8 @@ Partial Public Class Form1
                         ' 100 \ 2 and 40 \ 2 give a 50x20 region by integer division. The -25 and
                         ' -10 offsets centre it on the bullet.
                         g.DrawImage(PicZak4_Robo0_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_D_V5_Val0_0_0_x(i, i2) - 25, ch_Teki1_1_D_V5_Val0_0_0_y(i, i2) - 10), New Size(100 \ 2, 40 \ 2)), New Rectangle(New Point(0, 0), New Size(100 \ 2, 40 \ 2)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix.Dispose()
                     End If
                 Next
             Next
@@ -149,6 +153,8 @@ Partial Public Class Form1
                         g.Transform = Matrix
                         ' 88 \ 2 and 28 \ 2 give 44x14, centred by the -22 and -7 offsets.
                         g.DrawImage(PicSt2_Sfs0_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_D_V5_Val0_0_0_x(i, i2) - 22, ch_Teki1_1_D_V5_Val0_0_0_y(i, i2) - 7), New Size(88 \ 2, 28 \ 2)), New Rectangle(New Point(0, 0), New Size(88 \ 2, 28 \ 2)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix.Dispose()
                     End If
                 Next
             Next
@@ -162,6 +168,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = Matrix
                         g.DrawImage(PicZak4_Robo0_0_Val00.Image, New Rectangle(New Point(ch_Teki1_1_D_V5_Val0_0_0_x(i, i2) - 25, ch_Teki1_1_D_V5_Val0_0_0_y(i, i2) - 10), New Size(100 \ 2, 40 \ 2)), New Rectangle(New Point(0, 0), New Size(100 \ 2, 40 \ 2)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix.Dispose()
                     End If
                 Next
             Next
@@ -444,6 +452,8 @@ Partial Public Class Form1
                         ' 92 \ 2 and 36 \ 2 give 46x18, centred on the bullet by the -23 and -9
                         ' offsets.
                         g.DrawImage(PicZak4_Robo0_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_MJ_U_V5_Val0_0_0_x(k2, k5) - 23, ch_Teki1_1_MJ_U_V5_Val0_0_0_y(k2, k5) - 9), New Size(92 \ 2, 36 \ 2)), New Rectangle(New Point(0, 0), New Size(92 \ 2, 36 \ 2)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix.Dispose()
                     End If
                 Next
             Next
@@ -459,6 +469,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = Matrix
                         g.DrawImage(PicZak4_Robo0_0_Val01.Image, New Rectangle(New Point(ch_Teki1_1_MJ_U_V5_Val0_0_0_x(k2, k5) - 23, ch_Teki1_1_MJ_U_V5_Val0_0_0_y(k2, k5) - 9), New Size(92 \ 2, 36 \ 2)), New Rectangle(New Point(0, 0), New Size(92 \ 2, 36 \ 2)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Matrix.Dispose()
                     End If
                 Next
             Next
