@@ -323,6 +323,8 @@ Partial Public Class Form1
                                 New Rectangle(New Point(0, 0),
                                     New Size(40, 12)),
                                 GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrixr1.Dispose()
                     End If
                 Next
             Next
@@ -367,6 +369,8 @@ Partial Public Class Form1
                                                 New Size(80, 32)),
                                          GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrixr1.Dispose()
                     End If
                 Next
             Next
@@ -386,6 +390,8 @@ Partial Public Class Form1
                                      New Rectangle(New Point(0, 0),
                                             New Size(54, 20)),
                                      GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrixr1.Dispose()
                     End If
                 Next
             Next
@@ -415,6 +421,8 @@ Partial Public Class Form1
                                          New Rectangle(New Point(0, 0),
                                                     New Size(50, 20)),
                                          GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrixr1.Dispose()
 
                     End If
                 Next
@@ -448,6 +456,8 @@ Partial Public Class Form1
                                                 New Size(80, 32)),
                                          GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        matrixr1.Dispose()
                     End If
                 Next
             Next
@@ -467,6 +477,8 @@ Partial Public Class Form1
                                      New Rectangle(New Point(0, 0),
                                             New Size(54, 20)),
                                      GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrixr1.Dispose()
                     End If
                 Next
             Next
