@@ -7,10 +7,11 @@ Partial Public Class Form1
     'フォームが読み込まれる時
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        ' Image.FromFile resolves "images/..." against the current working directory, not the
-        ' executable's folder, so starting the game from another directory fails here. A missing
-        ' or unreadable file throws and ends this handler. Every picture after it stays empty and
-        ' the timer is never enabled. Each file stays locked for as long as its Image is alive.
+        ' Image.FromFile resolves "images/..." against the current working directory, so that
+        ' directory is first set to the executable's folder. A missing or unreadable file throws
+        ' and ends this handler. Every picture after it stays empty and the timer is never
+        ' enabled. Each file stays locked for as long as its Image is alive.
+        System.Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
         PicTitleCg01.Image = Image.FromFile("images/Title00_0.png") 'タイトル画像
 
         PicBack_Bou0_1.Image = Image.FromFile("images/Back_Bou0_1.png")
