@@ -111,6 +111,8 @@ Partial Public Class Form1
 
                         '描画範囲の作成 | image to graphics 
                         ptgr.DrawImage(PicZak4_Robo0_0_Val04.Image, New Rectangle(New Point(ch_Teki1_1_D_V7_Val0_0_0_x(Counter0, Counter1) - 29, ch_Teki1_1_D_V7_Val0_0_0_y(Counter0, Counter1) - 18 \ 2), New Size(54, 18)), New Rectangle(New Point(0, 0), New Size(54, 18)), GraphicsUnit.Pixel)
+                        ptgr.Dispose()
+                        Piv_Matrix2.Dispose()
                     End If
                 Next
             Next
@@ -129,6 +131,8 @@ Partial Public Class Form1
 
                         '描画範囲の作成 | image to graphics 
                         ptgr.DrawImage(PicZak4_Robo0_0_Val07.Image, New Rectangle(New Point(ch_Teki1_1_D_V7_Val0_0_0_x(Counter0, Counter1) - 62 \ 2, ch_Teki1_1_D_V7_Val0_0_0_y(Counter0, Counter1) - 24 \ 2), New Size(62, 24)), New Rectangle(New Point(0, 0), New Size(62, 24)), GraphicsUnit.Pixel)
+                        ptgr.Dispose()
+                        Piv_Matrix2.Dispose()
                     End If
                 Next
             Next
@@ -149,6 +153,8 @@ Partial Public Class Form1
 
                         '描画範囲の作成 | image to graphics 
                         ptgr.DrawImage(PicZak4_Robo0_0_Val04.Image, New Rectangle(New Point(ch_Teki1_1_D_V7_Val0_0_0_x(Counter0, Counter1) - 29, ch_Teki1_1_D_V7_Val0_0_0_y(Counter0, Counter1) - 18 \ 2), New Size(54, 18)), New Rectangle(New Point(0, 0), New Size(54, 18)), GraphicsUnit.Pixel)
+                        ptgr.Dispose()
+                        Piv_Matrix2.Dispose()
                     End If
                 Next
             Next
@@ -167,6 +173,8 @@ Partial Public Class Form1
 
                         '描画範囲の作成 | image to graphics 
                         ptgr.DrawImage(PicZak4_Robo0_0_Val07.Image, New Rectangle(New Point(ch_Teki1_1_D_V7_Val0_0_0_x(Counter0, Counter1) - 62 \ 2, ch_Teki1_1_D_V7_Val0_0_0_y(Counter0, Counter1) - 24 \ 2), New Size(62, 24)), New Rectangle(New Point(0, 0), New Size(62, 24)), GraphicsUnit.Pixel)
+                        ptgr.Dispose()
+                        Piv_Matrix2.Dispose()
                     End If
                 Next
             Next
