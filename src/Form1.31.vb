@@ -25,6 +25,8 @@ Partial Public Class Form1
                             ' Slot 46 uses the larger 80 by 32 sprite, offset by half its size.
                             gg.DrawImage(PicZak4_Robo0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_C_V7_Val0_0_0_x(cnt, i) - 40), CInt(ch_Teki1_1_MJ_C_V7_Val0_0_0_y(cnt, i) - 16)), New Size(80, 32)), New Rectangle(New Point(0, 0), New Size(80, 32)), GraphicsUnit.Pixel)
                         End If
+                        gg.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -38,6 +40,8 @@ Partial Public Class Form1
                         Dim gg2 As Graphics = Graphics.FromImage(CanvasWork)
                         gg2.Transform = myMatrix2
                         gg2.DrawImage(PicZak4_Robo0_3_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_C_V7_Val0_0_0_x(cnt, i) - 27), CInt(ch_Teki1_1_MJ_C_V7_Val0_0_0_y(cnt, i) - 10)), New Size(54, 20)), New Rectangle(New Point(0, 0), New Size(54, 20)), GraphicsUnit.Pixel)
+                        gg2.Dispose()
+                        myMatrix2.Dispose()
                     End If
                 Next
             Next
@@ -62,6 +66,8 @@ Partial Public Class Form1
                         If kazu0 = 46 Then
                             gg.DrawImage(PicZak4_Robo0_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_C_V7_Val0_0_0_x(kazu0, j) - 40), CInt(ch_Teki1_1_MJ_C_V7_Val0_0_0_y(kazu0, j) - 16)), New Size(80, 32)), New Rectangle(New Point(0, 0), New Size(80, 32)), GraphicsUnit.Pixel)
                         End If
+                        gg.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -75,6 +81,8 @@ Partial Public Class Form1
                         Dim gg2 As Graphics = Graphics.FromImage(CanvasWork)
                         gg2.Transform = myMatrix2
                         gg2.DrawImage(PicZak4_Robo0_3_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_C_V7_Val0_0_0_x(kazu0, j) - 27), CInt(ch_Teki1_1_MJ_C_V7_Val0_0_0_y(kazu0, j) - 10)), New Size(54, 20)), New Rectangle(New Point(0, 0), New Size(54, 20)), GraphicsUnit.Pixel)
+                        gg2.Dispose()
+                        myMatrix2.Dispose()
                     End If
                 Next
             Next
@@ -319,6 +327,8 @@ Partial Public Class Form1
                         ' constant changes the drawn width; the x offset of 28 and y offset of 13
                         ' centre the sprite.
                         gg.DrawImage(PicBoss1_2_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_0_x(kazu0, i) - 28), CInt(ch_Teki1_1_V36_Val0_0_0_y(kazu0, i) - 13)), New Size(ch_Teki1_1_MAX, 26)), New Rectangle(New Point(0, 0), New Size(ch_Teki1_1_MAX, 26)), GraphicsUnit.Pixel)
+                        gg.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next
@@ -348,6 +358,8 @@ Partial Public Class Form1
 
                         gg.Transform = myMatrix
                         gg.DrawImage(PicBoss1_2_0_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_V36_Val0_0_1_x(kazu0, i) - 28), CInt(ch_Teki1_1_V36_Val0_0_1_y(kazu0, i) - 13)), New Size(ch_Teki1_1_MAX, 26)), New Rectangle(New Point(0, 0), New Size(ch_Teki1_1_MAX, 26)), GraphicsUnit.Pixel)
+                        gg.Dispose()
+                        myMatrix.Dispose()
 
                     End If
                 Next
