@@ -123,6 +123,8 @@ Partial Public Class Form1
                         Dim sz0 As New System.Drawing.Size(36, 20)
                         Dim rcSrc As New System.Drawing.Rectangle(pt0, sz0)
                         gr.DrawImage(PicZak1_1_3_Val00.Image, rcDest, rcSrc, GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        mtx.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -356,6 +358,8 @@ Partial Public Class Form1
                         Dim sz0 As New System.Drawing.Size(36, 20)
                         Dim rcSrc As New System.Drawing.Rectangle(pt0, sz0)
                         gr.DrawImage(PicZak1_1_3_Val00.Image, rcDest, rcSrc, GraphicsUnit.Pixel)
+                        gr.Dispose()
+                        mtx.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
