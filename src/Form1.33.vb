@@ -54,7 +54,7 @@ Partial Public Class Form1
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(cnt1, cnt2) = 1 Then
                         Dim mat As Drawing2D.Matrix = New Drawing2D.Matrix()
                         mat.RotateAt(CInt(180 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(cnt1, cnt2) * 180.0 / Math.PI), New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(cnt1, cnt2)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(cnt1, cnt2))))
-                        Dim g As Graphics = Graphics.FromImage(CanvasWork) : g.Transform = mat : g.DrawImage(PicBoss1_2_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(cnt1, cnt2) - 36), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(cnt1, cnt2) - 26)), New Size(72, 52)), New Rectangle(New Point(0, 0), New Size(72, 52)), GraphicsUnit.Pixel)
+                        Dim g As Graphics = Graphics.FromImage(CanvasWork) : g.Transform = mat : g.DrawImage(PicBoss1_2_0_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(cnt1, cnt2) - 36), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(cnt1, cnt2) - 26)), New Size(72, 52)), New Rectangle(New Point(0, 0), New Size(72, 52)), GraphicsUnit.Pixel) : g.Dispose() : mat.Dispose()
                     End If
                 Next
             Next
@@ -65,7 +65,7 @@ Partial Public Class Form1
                     If ch_Teki1_1_Hou_C_V1_Val0_0_0_active(cnt1, cnt2) = 1 Then
                         Dim mat As Drawing2D.Matrix = New Drawing2D.Matrix()
                         mat.RotateAt(CInt(180 + ch_Teki1_1_Hou_C_V1_Val0_0_0_dr(cnt1, cnt2) * 180.0 / Math.PI), New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(cnt1, cnt2)), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(cnt1, cnt2))))
-                        Dim g As Graphics = Graphics.FromImage(CanvasWork) : g.Transform = mat : g.DrawImage(PicZak1_1_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(cnt1, cnt2) - 15), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(cnt1, cnt2) - 13)), New Size(30, 26)), New Rectangle(New Point(0, 0), New Size(30, 26)), GraphicsUnit.Pixel)
+                        Dim g As Graphics = Graphics.FromImage(CanvasWork) : g.Transform = mat : g.DrawImage(PicZak1_1_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_x(cnt1, cnt2) - 15), CInt(ch_Teki1_1_Hou_C_V1_Val0_0_0_y(cnt1, cnt2) - 13)), New Size(30, 26)), New Rectangle(New Point(0, 0), New Size(30, 26)), GraphicsUnit.Pixel) : g.Dispose() : mat.Dispose()
                     End If
                 Next
             Next
@@ -223,7 +223,7 @@ Partial Public Class Form1
                         ' The sprite is centred on (x, y) and rotated about that same point by 180
                         ' degrees plus the heading. CInt rounds the angle to whole degrees.
                         mat.RotateAt(CInt(180 + ch_Teki1_1_Hou_En_C_V18_108_Val0_0_0_dr(cnt1, cnt2) * 180.0 / Math.PI), New Point(CInt(ch_Teki1_1_Hou_En_C_V18_108_Val0_0_0_x(cnt1, cnt2)), CInt(ch_Teki1_1_Hou_En_C_V18_108_Val0_0_0_y(cnt1, cnt2))))
-                        Dim g As Graphics = Graphics.FromImage(CanvasWork) : g.Transform = mat : g.DrawImage(PicBoss1_2_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_En_C_V18_108_Val0_0_0_x(cnt1, cnt2) - 25), CInt(ch_Teki1_1_Hou_En_C_V18_108_Val0_0_0_y(cnt1, cnt2) - 13)), New Size(50, 26)), New Rectangle(New Point(0, 0), New Size(50, 26)), GraphicsUnit.Pixel)
+                        Dim g As Graphics = Graphics.FromImage(CanvasWork) : g.Transform = mat : g.DrawImage(PicBoss1_2_0_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Hou_En_C_V18_108_Val0_0_0_x(cnt1, cnt2) - 25), CInt(ch_Teki1_1_Hou_En_C_V18_108_Val0_0_0_y(cnt1, cnt2) - 13)), New Size(50, 26)), New Rectangle(New Point(0, 0), New Size(50, 26)), GraphicsUnit.Pixel) : g.Dispose() : mat.Dispose()
                     End If
                 Next
             Next
