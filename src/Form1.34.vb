@@ -77,6 +77,8 @@ Partial Public Class Form1
                         gp = New Point(ch_Teki1_1_V18_108_En_U_Val0_0_0_x(i, j) - 48 \ 2, ch_Teki1_1_V18_108_En_U_Val0_0_0_y(i, j) - 24 \ 2)
                         gs = New Size(48, 24)
                         g.DrawImage(PicBoss1_2_1_Val01.Image, New Rectangle(gp, gs), New Rectangle(New Point(0, 0), gs), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        TempMat.Dispose()
                     End If
                 Next j
             Next i
@@ -90,6 +92,8 @@ Partial Public Class Form1
                         gp = New Point(ch_Teki1_1_V18_108_En_U_Val0_0_0_x(i, j) - 44 \ 2, ch_Teki1_1_V18_108_En_U_Val0_0_0_y(i, j) - 18 \ 2)
                         gs = New Size(44, 18)
                         g.DrawImage(PicZak4_Robo0_4_Val02.Image, New Rectangle(gp, gs), New Rectangle(New Point(0, 0), gs), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        TempMat.Dispose()
                     End If
                 Next j
             Next i
@@ -106,6 +110,8 @@ Partial Public Class Form1
                         gp = New Point(ch_Teki1_1_V18_108_En_U_Val0_0_0_x(i, j) - 46 \ 2, ch_Teki1_1_V18_108_En_U_Val0_0_0_y(i, j) - 16 \ 2)
                         gs = New Size(46, 16)
                         g.DrawImage(PicSt2_Sfs0_1_Val00.Image, New Rectangle(gp, gs), New Rectangle(New Point(0, 0), gs), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        TempMat.Dispose()
                     End If
                 Next j
             Next i
@@ -335,6 +341,8 @@ Partial Public Class Form1
                             gs = New Size(50, 22)
                             g.DrawImage(PicBoss1_2_4_Val01.Image, New Rectangle(gp, gs), New Rectangle(New Point(0, 0), gs), GraphicsUnit.Pixel)
                         End If    '38<= i <=41 , active=1
+                        g.Dispose()
+                        TempMat.Dispose()
                     End If
                 Next j
             Next i
@@ -348,6 +356,8 @@ Partial Public Class Form1
                         gp = New Point(ch_Teki1_1_V18_108_En_C_Val0_0_0_x(i, j) - 52 \ 2, ch_Teki1_1_V18_108_En_C_Val0_0_0_y(i, j) - 20 \ 2)
                         gs = New Size(52, 20)
                         g.DrawImage(PicZak4_Robo0_3_Val02.Image, New Rectangle(gp, gs), New Rectangle(New Point(0, 0), gs), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        TempMat.Dispose()
                     End If
                 Next j
             Next i
@@ -371,6 +381,8 @@ Partial Public Class Form1
                             gs = New Size(44, 16)
                             g.DrawImage(PicSt2_Sfs0_0_Val00.Image, New Rectangle(gp, gs), New Rectangle(New Point(0, 0), gs), GraphicsUnit.Pixel)
                         End If     '16<= i <= 19 , active=1
+                        g.Dispose()
+                        TempMat.Dispose()
                     End If
                 Next j
             Next i
