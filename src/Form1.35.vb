@@ -234,6 +234,8 @@ Partial Public Class Form1
                                 CInt(ch_Teki1_1_V18_108_En_D_Val0_0_0_y(r0, r1) - 24 / 2)),
                                 New Size(48, 24)),
                             New Rectangle(New Point(0, 0), New Size(48, 24)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -257,6 +259,8 @@ Partial Public Class Form1
                            New Size(46, 20)),
                            New Rectangle(New Point(0, 0), New Size(46, 20)),
                             GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -284,6 +288,8 @@ Partial Public Class Form1
                                New Size(46, 16)),
                                New Rectangle(New Point(0, 0), New Size(46, 16)),
                                 GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
@@ -484,6 +490,8 @@ Partial Public Class Form1
                             CInt(ch_Teki1_1_MJ_V18_108_En_U_Val0_0_0_y(r0, r1) - 20 / 2)), '縮小比率で変化
                             New Size(48, 20)), '縮小比率で変化
                             New Rectangle(New Point(0, 0), New Size(48, 20)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        mat.Dispose()
                     End If
                 Next
             Next
