@@ -208,6 +208,8 @@ Partial Public Class Form1
                         g3.DrawImage(PicZak2_Val01.Image, _
                                         New Rectangle(New Point(CInt(ch_Teki1_1_Gw_U_V1_Val0_0_0_x(Kazu0, Kazu1) - 17), CInt(ch_Teki1_1_Gw_U_V1_Val0_0_0_y(Kazu0, Kazu1) - 5)), New Size(34, 10)), _
                                         New Rectangle(New Point(0, 0), New Size(34, 10)), GraphicsUnit.Pixel) '描画
+                        g3.Dispose()
+                        myMatrix3.Dispose()
 
                     End If
                 Next
@@ -243,6 +245,9 @@ Partial Public Class Form1
                                             New Rectangle(New Point(0, 0), New Size(38, 14)), GraphicsUnit.Pixel) '描画
 
                         End If
+
+                        g3.Dispose()
+                        myMatrix3.Dispose()
 
                     End If
                 Next
@@ -406,6 +411,9 @@ Partial Public Class Form1
                                             New Rectangle(New Point(0, 0), New Size(36, 14)), GraphicsUnit.Pixel) '描画
 
                         End If
+
+                        g3.Dispose()
+                        myMatrix3.Dispose()
 
                     End If
                 Next
