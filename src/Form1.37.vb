@@ -112,6 +112,8 @@ Partial Public Class Form1
                         CanvasG = Graphics.FromImage(CanvasWork)
                         CanvasG.Transform = rp
                         CanvasG.DrawImage(PicZak2_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Gw_D_V1_Val0_0_0_x(ie0, ie1) - 17), CInt(ch_Teki1_1_Gw_D_V1_Val0_0_0_y(ie0, ie1) - 5)), New Size(34, 10)), New Rectangle(New Point(0, 0), New Size(34, 10)), GraphicsUnit.Pixel)
+                        CanvasG.Dispose()
+                        rp.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -134,6 +136,8 @@ Partial Public Class Form1
                         If (ie0 >= 15 And ie0 <= 28) Then
                             CanvasG.DrawImage(PicZak12_Val04.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Gw_D_V1_Val0_0_0_x(ie0, ie1) - 19), CInt(ch_Teki1_1_Gw_D_V1_Val0_0_0_y(ie0, ie1) - 7)), New Size(38, 14)), New Rectangle(New Point(0, 0), New Size(38, 14)), GraphicsUnit.Pixel)
                         End If
+                        CanvasG.Dispose()
+                        rp.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -288,6 +292,8 @@ Partial Public Class Form1
                             ' The 36 by 14 sprite is centred on (x, y).
                             CanvasG.DrawImage(PicZak12_Val05.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Gw_D_V1_Val1_0_0_x(ie0, ie1) - 18), CInt(ch_Teki1_1_Gw_D_V1_Val1_0_0_y(ie0, ie1) - 7)), New Size(36, 14)), New Rectangle(New Point(0, 0), New Size(36, 14)), GraphicsUnit.Pixel)
                         End If
+                        CanvasG.Dispose()
+                        rp.Dispose()
                     End If
                 Next ie1
             Next ie0
