@@ -122,6 +122,8 @@ Partial Public Class Form1
                         ' The 34×10 source region is drawn at the same size, centered at (x - 17,
                         ' y - 5).
                         g.DrawImage(PicZak1_Val03.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) - 34 / 2, ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) - 10 / 2), New Size(34, 10)), New Rectangle(New Point(0, 0), New Size(34, 10)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -136,6 +138,8 @@ Partial Public Class Form1
                         g.Transform = m
                         ' Drawn at 42×16, centered at (x - 21, y - 8).
                         g.DrawImage(PicBoss1_Val05.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) - 42 / 2, ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) - 16 / 2), New Size(42, 16)), New Rectangle(New Point(0, 0), New Size(42, 16)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -150,6 +154,8 @@ Partial Public Class Form1
                         g.Transform = m
                         ' Drawn at 56×28, centered at (x - 28, y - 14).
                         g.DrawImage(PicBoss1_2_2_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) - 56 / 2, ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) - 28 / 2), New Size(56, 28)), New Rectangle(New Point(0, 0), New Size(56, 28)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
@@ -176,6 +182,8 @@ Partial Public Class Form1
                         If ie0 >= 6 And ie0 <= 15 Then
                             g.DrawImage(PicZak1_1_3_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) - 40 / 2, ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) - 16 / 2), New Size(40, 16)), New Rectangle(New Point(0, 0), New Size(40, 16)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        m.Dispose()
                     End If
                 Next
             Next
