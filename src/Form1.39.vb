@@ -24,6 +24,8 @@ Partial Public Class Form1
                         g.Transform = Martix1
                         '画像を描く
                         g.DrawImage(PicBoss1_Val06.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1) - 21, ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1) - 6), New System.Drawing.Size(42, 12)), New Rectangle(New Point(0, 0), New System.Drawing.Size(42, 12)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Martix1.Dispose()
                     End If
                 Next
             Next
@@ -42,6 +44,8 @@ Partial Public Class Form1
                         g.Transform = Martix1
                         '画像を描く
                         g.DrawImage(PicBoss1_2_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1) - 34, ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1) - 12), New System.Drawing.Size(68, 24)), New Rectangle(New Point(0, 0), New System.Drawing.Size(68, 24)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Martix1.Dispose()
                     End If
                 Next
             Next
@@ -58,6 +62,8 @@ Partial Public Class Form1
                         g.Transform = Martix1
                         '画像を描く
                         g.DrawImage(PicZak1_1_4_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1) - 21, ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1) - 9), New System.Drawing.Size(42, 18)), New Rectangle(New Point(0, 0), New System.Drawing.Size(42, 18)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Martix1.Dispose()
                     End If
                 Next
             Next
@@ -213,6 +219,8 @@ Partial Public Class Form1
                         g.Transform = Martix1
                         '画像を描く
                         g.DrawImage(PicBoss1_2_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val2_0_0_x(Kazu0, Kazu1) - 27, ch_Teki1_1_Bw_U_V1_Val2_0_0_y(Kazu0, Kazu1) - 14), New System.Drawing.Size(54, 28)), New Rectangle(New Point(0, 0), New System.Drawing.Size(54, 28)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Martix1.Dispose()
                     End If
                 Next
             Next
@@ -361,6 +369,8 @@ Partial Public Class Form1
                         g.Transform = Martix1
                         '画像を描く
                         g.DrawImage(PicSt2_Sfs0_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V3_Val0_0_0_x(Kazu0, Kazu1) - 21, ch_Teki1_1_Bw_U_V3_Val0_0_0_y(Kazu0, Kazu1) - 7), New System.Drawing.Size(42, 14)), New Rectangle(New Point(0, 0), New System.Drawing.Size(42, 14)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        Martix1.Dispose()
                     End If
                 Next
             Next
