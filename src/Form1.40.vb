@@ -285,6 +285,8 @@ Partial Public Class Form1
                         , New System.Drawing.Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V1_Val0_0_0_x(ie0, ie1) - 16), CInt(ch_Teki1_1_Bw_D_V1_Val0_0_0_y(ie0, ie1) - 7)), New Size(32, 14)) _
                         , New System.Drawing.Rectangle(0, 0, 32, 14) _
                         , GraphicsUnit.Pixel)
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -302,6 +304,8 @@ Partial Public Class Form1
                             , New System.Drawing.Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V1_Val0_0_0_x(ie0, ie1) - 23), CInt(ch_Teki1_1_Bw_D_V1_Val0_0_0_y(ie0, ie1) - 7)), New Size(46, 14)) _
                             , New System.Drawing.Rectangle(0, 0, 46, 14) _
                             , GraphicsUnit.Pixel)
+                    g.Dispose()
+                    myMatrix.Dispose()
                 End If
             Next ie1
             For ie0 = 38 To 45
@@ -325,6 +329,8 @@ Partial Public Class Form1
                             , New System.Drawing.Rectangle(0, 0, 42, 16) _
                             , GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
             Next ie0
@@ -356,6 +362,8 @@ Partial Public Class Form1
                             , New System.Drawing.Rectangle(0, 0, 40, 16) _
                             , GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        myMatrix.Dispose()
                     End If
                 Next ie1
             Next ie0
