@@ -156,6 +156,7 @@ Partial Public Class Form1
                         ' from the image's top-left at the same size, so the sprite is drawn
                         ' unscaled.
                         g.DrawImage(PicBoss1_Val08.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) - 22), CInt(ch_Teki1_1_Bw_D_V1_Val1_0_0_y(i, j) - 8)), New Size(22 * 2, 8 * 2)), New Rectangle(New Point(0, 0), New Size(22 * 2, 8 * 2)), GraphicsUnit.Pixel)
+                        g.Dispose() : Canvas_myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -167,6 +168,7 @@ Partial Public Class Form1
                         Dim g As Graphics
                         g = Graphics.FromImage(CanvasWork) : g.Transform = Canvas_myMatrix
                         g.DrawImage(PicBoss1_2_3_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) - 34), CInt(ch_Teki1_1_Bw_D_V1_Val1_0_0_y(i, j) - 12)), New Size(34 * 2, 12 * 2)), New Rectangle(New Point(0, 0), New Size(34 * 2, 12 * 2)), GraphicsUnit.Pixel)
+                        g.Dispose() : Canvas_myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -178,6 +180,7 @@ Partial Public Class Form1
                         Dim g As Graphics
                         g = Graphics.FromImage(CanvasWork) : g.Transform = Canvas_myMatrix
                         g.DrawImage(PicZak4_Robo0_4_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) - 26), CInt(ch_Teki1_1_Bw_D_V1_Val1_0_0_y(i, j) - 10)), New Size(26 * 2, 10 * 2)), New Rectangle(New Point(0, 0), New Size(26 * 2, 10 * 2)), GraphicsUnit.Pixel)
+                        g.Dispose() : Canvas_myMatrix.Dispose()
                     End If
                 Next
             Next
@@ -191,6 +194,7 @@ Partial Public Class Form1
                         Dim g As Graphics
                         g = Graphics.FromImage(CanvasWork) : g.Transform = Canvas_myMatrix
                         g.DrawImage(PicZak1_1_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V1_Val1_0_0_x(i, j) - 21), CInt(ch_Teki1_1_Bw_D_V1_Val1_0_0_y(i, j) - 9)), New Size(21 * 2, 9 * 2)), New Rectangle(New Point(0, 0), New Size(21 * 2, 9 * 2)), GraphicsUnit.Pixel)
+                        g.Dispose() : Canvas_myMatrix.Dispose()
                     End If
                 Next
             Next
