@@ -22,6 +22,8 @@ Partial Public Class Form1
                         ' Source and target are both 54 by 28, so the sprite is drawn unscaled and
                         ' offset by half its size.
                         g.DrawImage(PicBoss1_2_1_Val02.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V1_Val2_0_0_x(Kazu0, Kazu1) - 27), CInt(ch_Teki1_1_Bw_D_V1_Val2_0_0_y(Kazu0, Kazu1) - 14)), New Size(54, 28)), New Rectangle(New Point(0, 0), New Size(54, 28)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -35,6 +37,8 @@ Partial Public Class Form1
                         g.Transform = matrix
                         ' This sprite is 54 by 20, so its y offset is 10 instead of 14.
                         g.DrawImage(PicZak4_Robo0_4_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V1_Val2_0_0_x(Kazu0, Kazu1) - 27), CInt(ch_Teki1_1_Bw_D_V1_Val2_0_0_y(Kazu0, Kazu1) - 10)), New Size(54, 20)), New Rectangle(New Point(0, 0), New Size(54, 20)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -201,6 +205,8 @@ Partial Public Class Form1
                         g.Transform = matrix
                         ' The 50 by 18 sprite is centered on the bullet with offsets of 25 and 9.
                         g.DrawImage(PicZak4_Robo0_3_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V1_Val3_0_0_x(Kazu0, Kazu1) - 25), CInt(ch_Teki1_1_Bw_D_V1_Val3_0_0_y(Kazu0, Kazu1) - 9)), New Size(50, 18)), New Rectangle(New Point(0, 0), New Size(50, 18)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
@@ -356,6 +362,8 @@ Partial Public Class Form1
                         ' The 48 by 16 sprite is centered with offsets of 24 and 8, for enemies 16
                         ' to 19 on stage 2.
                         g.DrawImage(PicSt2_Sfs0_2_Val01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_Bw_D_V3_Val0_0_0_x(Kazu0, Kazu1) - 24), CInt(ch_Teki1_1_Bw_D_V3_Val0_0_0_y(Kazu0, Kazu1) - 8)), New Size(48, 16)), New Rectangle(New Point(0, 0), New Size(48, 16)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        matrix.Dispose()
                     End If
                 Next Kazu1
             Next Kazu0
