@@ -103,6 +103,8 @@ Partial Public Class Form1
                         If aa >= 42 And aa <= 45 Then
                             g.DrawImage(PicZak4_Robo0_1_Val00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_MJ_Bw_D_V1_Val0_0_0_x(aa, bb) - 21), CInt(ch_Teki1_1_MJ_Bw_D_V1_Val0_0_0_y(aa, bb) - 8)), New Size(42, 16)), New Rectangle(New Point(0, 0), New Size(42, 16)), GraphicsUnit.Pixel)
                         End If
+                        g.Dispose()
+                        autoRotateMatrix.Dispose()
 
                     End If
                 Next bb
@@ -172,8 +174,10 @@ Partial Public Class Form1
                                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                     ' La01 is drawn after La00, so it lies on top.
                                     g.DrawImage(PicBoss1_La00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BLA_C_V1_Val0_0_0_x(aa, bb)), CInt(ch_Teki1_1_BLA_C_V1_Val0_0_0_y(aa, bb) - 40)), New Size(1200, 80)), New Rectangle(New Point(0, CInt(80 * ch_Teki1_1_BLA_C_V1_Val0_0_0_acn(aa, bb))), New Size(1200, 80)), GraphicsUnit.Pixel)
+                                    g.Dispose()
                                     g = Graphics.FromImage(CanvasWork)
                                     g.DrawImage(PicBoss1_La01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BLA_C_V1_Val0_0_0_x(aa, bb)), CInt(ch_Teki1_1_BLA_C_V1_Val0_0_0_y(aa, bb) - 45)), New Size(1200, 90)), New Rectangle(New Point(0, CInt(90 * ch_Teki1_1_BLA_C_V1_Val0_0_0_acn(aa, bb))), New Size(1200, 90)), GraphicsUnit.Pixel)
+                                    g.Dispose()
                                 End If
                                 ' For BonBon_Cnt n from 3 to 22 the beam narrows. La00 goes from
                                 ' 80 to 4 px as 80 - 4(n-3), moved down by half the loss to stay
@@ -183,8 +187,10 @@ Partial Public Class Form1
                                 If ch_Teki1_1_BonBon_Cnt(aa) >= 3 And ch_Teki1_1_BonBon_Cnt(aa) <= 22 Then
                                     Dim g As Graphics = Graphics.FromImage(CanvasWork)
                                     g.DrawImage(PicBoss1_La00.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BLA_C_V1_Val0_0_0_x(aa, bb)), CInt(ch_Teki1_1_BLA_C_V1_Val0_0_0_y(aa, bb) - 40 + (2 * (ch_Teki1_1_BonBon_Cnt(aa) - 3)))), New Size(1200, 80 - (4 * (ch_Teki1_1_BonBon_Cnt(aa) - 3)))), New Rectangle(New Point(0, CInt(80 * ch_Teki1_1_BLA_C_V1_Val0_0_0_acn(aa, bb))), New Size(1200, 80)), GraphicsUnit.Pixel)
+                                    g.Dispose()
                                     g = Graphics.FromImage(CanvasWork)
                                     g.DrawImage(PicBoss1_La01.Image, New Rectangle(New Point(CInt(ch_Teki1_1_BLA_C_V1_Val0_0_0_x(aa, bb)), CInt(ch_Teki1_1_BLA_C_V1_Val0_0_0_y(aa, bb) - 45 + (9 / 4 * (ch_Teki1_1_BonBon_Cnt(aa) - 3)))), New Size(1200, CInt(90 - ((9 / 2) * (ch_Teki1_1_BonBon_Cnt(aa) - 3))))), New Rectangle(New Point(0, CInt(90 * ch_Teki1_1_BLA_C_V1_Val0_0_0_acn(aa, bb))), New Size(1200, 90)), GraphicsUnit.Pixel)
+                                    g.Dispose()
                                 End If
 
                             End If
