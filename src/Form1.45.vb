@@ -478,12 +478,16 @@ Partial Public Class Form1
                 If ch_StaffRoll1_1_Py >= 160 - 160 * i And ch_StaffRoll1_1_Py <= 320 - 160 * i Then
                     ' Each jitter is Next(20) minus Next(20), in the range -19 to 19 on each axis.
                     ' The fixed offsets add up to x -174 and y -45.
-                    Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) - 31 + 34 + Rnd.Next(20) - Rnd.Next(20), ch_StaffRoll1_1_Py + 160 * i + (-54 + 6 + 3) + Rnd.Next(20) - Rnd.Next(20), 360, 120)
+                    Using g As Graphics = Graphics.FromImage(CanvasWork)
+                        g.DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) - 31 + 34 + Rnd.Next(20) - Rnd.Next(20), ch_StaffRoll1_1_Py + 160 * i + (-54 + 6 + 3) + Rnd.Next(20) - Rnd.Next(20), 360, 120)
+                    End Using
                 Else
                     ' The steady copy is drawn at 422 by 114, while the shaking copy in this
                     ' routine is 360 by 120. The line therefore changes size as it enters or
                     ' leaves the band.
-                    Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) - 31 + 34, ch_StaffRoll1_1_Py + 160 * i + (-54 + 6 + 3), 422, 120 - 6)
+                    Using g As Graphics = Graphics.FromImage(CanvasWork)
+                        g.DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) - 31 + 34, ch_StaffRoll1_1_Py + 160 * i + (-54 + 6 + 3), 422, 120 - 6)
+                    End Using
 
                 End If
             Next
@@ -503,9 +507,13 @@ Partial Public Class Form1
                 ' This uses the same band test as Draw_Kz_Stf1_0. Only the base offsets differ: x
                 ' -177 and y -48.
                 If ch_StaffRoll1_1_Py >= 160 - 160 * i And ch_StaffRoll1_1_Py <= 320 - 160 * i Then
-                    Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) + Rnd.Next(20) - Rnd.Next(20), ch_StaffRoll1_1_Py + 160 * i + (-54 + 6) + Rnd.Next(20) - Rnd.Next(20), 360, 120)
+                    Using g As Graphics = Graphics.FromImage(CanvasWork)
+                        g.DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) + Rnd.Next(20) - Rnd.Next(20), ch_StaffRoll1_1_Py + 160 * i + (-54 + 6) + Rnd.Next(20) - Rnd.Next(20), 360, 120)
+                    End Using
                 Else
-                    Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177), ch_StaffRoll1_1_Py + 160 * i + (-54 + 6), 360 + 0, 120 - 0)
+                    Using g As Graphics = Graphics.FromImage(CanvasWork)
+                        g.DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177), ch_StaffRoll1_1_Py + 160 * i + (-54 + 6), 360 + 0, 120 - 0)
+                    End Using
 
 
                 End If
@@ -526,9 +534,13 @@ Partial Public Class Form1
                 If ch_StaffRoll1_1_Py >= 160 - 160 * i And ch_StaffRoll1_1_Py <= 320 - 160 * i Then
                     ' The x base here is -185, so this roll sits 8 px left of Draw_Kz_Stf2_0 with
                     ' the same y of -48.
-                    Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) - 8 + Rnd.Next(20) - Rnd.Next(20), ch_StaffRoll1_1_Py + 160 * i + (-54 + 6) + Rnd.Next(20) - Rnd.Next(20), 360, 120)
+                    Using g As Graphics = Graphics.FromImage(CanvasWork)
+                        g.DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) - 8 + Rnd.Next(20) - Rnd.Next(20), ch_StaffRoll1_1_Py + 160 * i + (-54 + 6) + Rnd.Next(20) - Rnd.Next(20), 360, 120)
+                    End Using
                 Else
-                    Graphics.FromImage(CanvasWork).DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) - 8, ch_StaffRoll1_1_Py + 160 * i + (-54 + 6), 360 + 0, 120)
+                    Using g As Graphics = Graphics.FromImage(CanvasWork)
+                        g.DrawImage(ImageCg1, ch_StaffRoll1_1_Px + (-177) - 8, ch_StaffRoll1_1_Py + 160 * i + (-54 + 6), 360 + 0, 120)
+                    End Using
 
                 End If
             Next
