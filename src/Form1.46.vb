@@ -12,6 +12,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
         Dim StrFont2 As New Font("Geneva", 12, FontStyle.Bold)
 
         Dim StrBrush As New SolidBrush(YMC_Color)
+        Dim StrGraphics As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
 
         ' Each line's range on Py is that band shifted by its 160*k offset. Ends are inclusive, so
@@ -24,7 +25,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py)
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "STAFF ROLL", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -34,7 +35,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 1))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "Programing   T. Norsatix", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -44,7 +45,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 2))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "CG   Weltevik Norsatix", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -54,7 +55,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 3))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "BGM  Obrerel Mute", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -64,7 +65,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 4))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "Produce  Talsarix Ray", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -74,7 +75,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 5))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "Text  Zalnetor", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -84,7 +85,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 6))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "Test Play   Pat Rowe", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -94,7 +95,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 7))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "Hp  FENNEFEN GAME WORLD", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -105,7 +106,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + B1280)
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "Hp  FENNEFEN STG COM", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -115,7 +116,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 9))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "Hp  SAMPLE BEAT PAGE", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -125,7 +126,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 10))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "Blog  FENNEFEN BLOG", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -135,7 +136,7 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 11))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "Ci-en  FENNEFEN", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
 
@@ -145,9 +146,13 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
             ch_StaffRoll1_1_Pos = New Point(ch_StaffRoll1_1_Px, ch_StaffRoll1_1_Py + (160 * 12))
         End If
 
-        System.Drawing.Graphics.FromImage(CanvasWork).DrawString( _
+        StrGraphics.DrawString( _
             "(c)2026  FENNEFEN", StrFont, StrBrush, ch_StaffRoll1_1_Pos)
 
+        StrGraphics.Dispose()
+        StrBrush.Dispose()
+        StrFont2.Dispose()
+        StrFont.Dispose()
     End Sub
 
     ''' <summary>
@@ -205,11 +210,12 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
     ''' until it slides off.
     ''' </summary>
     Private Sub DisplayCdCg1_1_1(ByVal CanvasWork As System.Drawing.Bitmap, ByVal ImageCg1 As System.Drawing.Image, ByVal ImageCg2 As System.Drawing.Image, ByVal Suu200 As Integer, ByVal M_St As Integer)
+        Dim CgGraphics As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(CanvasWork)
 
         ' Drawn first so that ImageCg1, which uses the same 600x600 rectangle, hides it during
         ' 37..50.
         If ((m_GameTime >= (37 + Suu200)) And (m_GameTime <= (164 + Suu200))) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+            CgGraphics.DrawImage( _
                 ImageCg2, 340, 60, 600, 600)
         End If
 
@@ -231,7 +237,9 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
                     CInt(600 - (16.6 * (m_GameTime - (164 + Suu200)))), _
                     CInt(600 - (16.6 * (m_GameTime - (164 + Suu200)))) _
                 )
+                .Dispose()
             End With
+            M_Mx2.Dispose()
         End If
 
         ' The picture grows from 0 to 16.6*35 = 581 pixels while turning +10 degrees per frame,
@@ -250,13 +258,15 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
                     CInt(16.6 * (m_GameTime - (1 + Suu200))), _
                     CInt(16.6 * (m_GameTime - (1 + Suu200))) _
                 )
+                .Dispose()
             End With
+            M_Mx2.Dispose()
         End If
 
         ' Full-size 600x600 at (340,60) is centred on (640,360), matching where the spin-in
         ' finished.
         If ((m_GameTime >= (37 + Suu200)) And (m_GameTime <= (50 + Suu200))) Then
-            System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+            CgGraphics.DrawImage( _
                 ImageCg1, 340, 60, 600, 600)
         End If
 
@@ -265,26 +275,27 @@ ByVal CanvasWork As System.Drawing.Bitmap, ByVal YMC_Color As Color)
         ' other M_St value draws nothing here, so ImageCg1 just disappears at 51.
         If ((m_GameTime >= (51 + Suu200)) And (m_GameTime <= (70 + Suu200))) Then
             If (M_St = 0) Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                CgGraphics.DrawImage( _
                     ImageCg1, 340 - (70 * (m_GameTime - (51 + Suu200))), 60, 600, 600)
             End If
 
             If (M_St = 1) Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                CgGraphics.DrawImage( _
                     ImageCg1, 340, 60 - (50 * (m_GameTime - (51 + Suu200))), 600, 600)
             End If
 
             If (M_St = 2) Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                CgGraphics.DrawImage( _
                     ImageCg1, 340 + (70 * (m_GameTime - (51 + Suu200))), 60, 600, 600)
             End If
 
             If (M_St = 3) Then
-                System.Drawing.Graphics.FromImage(CanvasWork).DrawImage( _
+                CgGraphics.DrawImage( _
                     ImageCg1, 340, 60 + (50 * (m_GameTime - (51 + Suu200))), 600, 600)
             End If
         End If
 
+        CgGraphics.Dispose()
     End Sub
 
     ''' <summary>
