@@ -282,10 +282,13 @@ Partial Public Class Form1
                 g = Graphics.FromImage(CanvasWork)
                 g.Transform = mtx
                 g.DrawImage(PicJiki01.Image, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 80, 60)
+                g.Dispose()
+                mtx.Dispose()
             Else
                 Dim g As Graphics
                 g = Graphics.FromImage(CanvasWork)
                 g.DrawImage(PicJiki01.Image, ch_Jiki1_1_Px, ch_Jiki1_1_Py, 80, 60)
+                g.Dispose()
             End If
         End If
     End Sub
