@@ -60,7 +60,11 @@ Partial Public Class Form1
 							ch_Jiki1_1_Shot1_1_Drt(m_Suu) = 0
 							' During a bomb, the heading equals the circle angle, so every shot of
 							' types 0 to 4 points away from the circle centre.
-							ch_Jiki1_1_Shot1_1_Dr(m_Suu) = 0 + 3.6 * (ch_Jiki1_1_BonBon_Cnt - 11) * 3.141592653589793 / 180
+							If ch_Jiki1_1_BonBon_Cnt >= 11 And ch_Jiki1_1_BonBon_Cnt <= 110 Then
+								ch_Jiki1_1_Shot1_1_Dr(m_Suu) = 0 + 3.6 * (ch_Jiki1_1_BonBon_Cnt - 11) * 3.141592653589793 / 180
+							Else
+								ch_Jiki1_1_Shot1_1_Dr(m_Suu) = 0
+							End If
 
 							' This flag is set last, after position and heading. A slot with
 							' Active 0 is the only kind filled, so a slot still at 1 is skipped
