@@ -118,6 +118,8 @@ Partial Public Class Form1
                                     End If
                                 End If
                             Next
+                            i.Dispose()
+                            j.Dispose()
                         End If
                     End If
                 End If
@@ -192,6 +194,7 @@ Partial Public Class Form1
         ' This flag gates drawing only. Fragment state is kept by the move routine whether or not
         ' it is drawn.
         If m_Teki_Bakuen_On = 1 Then
+            Dim g As Graphics = Graphics.FromImage(CanvasWork)
             For b As Integer = 0 To ch_Teki1_1_MAX
                 For c As Integer = 0 To ch_Jiki1_1_Shot1_1_MAX
                     For d As Integer = 0 To 7
@@ -200,11 +203,12 @@ Partial Public Class Form1
                             ' strip must be at least 64 pixels wide. It also shrinks with d to
                             ' size 16 - 2d, and the -8 + d offset keeps it centred on Px, Py. For
                             ' example, d = 3 draws 10x10 from Px - 5.
-                            Graphics.FromImage(CanvasWork).DrawImage(PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(b, c, d) - 8 + d, ch_Jiki1_1_Stb1_1_Shot1_1_Py(b, c, d) - 8 + d), New Size(16 - 2 * d, 16 - 2 * d)), New Rectangle(New Point(8 * d, 0), New Size(8, 8)), GraphicsUnit.Pixel)
+                            g.DrawImage(PicHahenen_0_7.Image, New Rectangle(New Point(ch_Jiki1_1_Stb1_1_Shot1_1_Px(b, c, d) - 8 + d, ch_Jiki1_1_Stb1_1_Shot1_1_Py(b, c, d) - 8 + d), New Size(16 - 2 * d, 16 - 2 * d)), New Rectangle(New Point(8 * d, 0), New Size(8, 8)), GraphicsUnit.Pixel)
                         End If
                     Next
                 Next
             Next
+            g.Dispose()
         End If
     End Sub
 End Class
