@@ -300,6 +300,8 @@ Partial Public Class Form1
                         ' The 50 x 18 sprite is offset by half its size (25, 9) so it stays
                         ' centred on the rotation point.
                         g.DrawImage(PicZak4_Robo0_0_Val05.Image, New Rectangle(New Point(ch_Teki1_1_MJ_U_V7_Val0_0_0_x(ie0, ie1) - (25), ch_Teki1_1_MJ_U_V7_Val0_0_0_y(ie0, ie1) - (9)), New Size(50, 18)), New Rectangle(New Point(0, 0), New Size(50, 18)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        pao.Dispose()
 
                     End If
 
@@ -322,6 +324,8 @@ Partial Public Class Form1
                         g2 = Graphics.FromImage(CanvasWork)
                         g2.Transform = pao2
                         g2.DrawImage(PicZak4_Robo0_0_Val07.Image, New Rectangle(New Point(ch_Teki1_1_MJ_U_V7_Val0_0_0_x(ie0, ie1) - (31), ch_Teki1_1_MJ_U_V7_Val0_0_0_y(ie0, ie1) - (12)), New Size(62, 24)), New Rectangle(New Point(0, 0), New Size(62, 24)), GraphicsUnit.Pixel)
+                        g2.Dispose()
+                        pao2.Dispose()
 
                     End If
 
@@ -345,6 +349,8 @@ Partial Public Class Form1
                         g = Graphics.FromImage(CanvasWork)
                         g.Transform = pao
                         g.DrawImage(PicZak4_Robo0_0_Val05.Image, New Rectangle(New Point(ch_Teki1_1_MJ_U_V7_Val0_0_0_x(ie0, ie1) - (25), ch_Teki1_1_MJ_U_V7_Val0_0_0_y(ie0, ie1) - (9)), New Size(50, 18)), New Rectangle(New Point(0, 0), New Size(50, 18)), GraphicsUnit.Pixel)
+                        g.Dispose()
+                        pao.Dispose()
 
                     End If
 
@@ -366,6 +372,8 @@ Partial Public Class Form1
                         g2 = Graphics.FromImage(CanvasWork)
                         g2.Transform = pao2
                         g2.DrawImage(PicZak4_Robo0_0_Val07.Image, New Rectangle(New Point(ch_Teki1_1_MJ_U_V7_Val0_0_0_x(ie0, ie1) - (31), ch_Teki1_1_MJ_U_V7_Val0_0_0_y(ie0, ie1) - (12)), New Size(62, 24)), New Rectangle(New Point(0, 0), New Size(62, 24)), GraphicsUnit.Pixel)
+                        g2.Dispose()
+                        pao2.Dispose()
 
                     End If
 
