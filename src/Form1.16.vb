@@ -41,6 +41,7 @@ Partial Public Class Form1
 
     '表示
     Private Sub DisplayTeki1_1_StNo2(ByVal CanvasWork As Bitmap)
+        Dim g0 As Graphics = Graphics.FromImage(CanvasWork)
 
         '1-1
         If m_Back_No = 2 Then
@@ -81,6 +82,8 @@ Partial Public Class Form1
 
                             '回転
                             g.DrawImage(Me.PicZak1_1_1.Image, ch_Teki1_1_Px(iRoop) - 13 + 11 - 1.5F * ch_Teki1_1_Rt1_2(iRoop) - 1.5F * ch_Teki1_1_Rt1_3(iRoop) + 3.6F * ch_Teki1_1_Rt1_4(iRoop), ch_Teki1_1_Py(iRoop) + 25 - 1.2F * ch_Teki1_1_Rt1_5(iRoop), 52, 28)
+                            g.Dispose()
+                            mtx.Dispose()
 
                         End If
 
@@ -105,6 +108,8 @@ Partial Public Class Form1
 
                             'ザコ１
                             g.DrawImage(Me.PicZak1_1_2.Image, ch_Teki1_1_Px(iRoop) - 15, ch_Teki1_1_Py(iRoop) - 25, 60, 80)
+                            g.Dispose()
+                            mtx.Dispose()
 
 
                         End If
@@ -195,6 +200,12 @@ Partial Public Class Form1
 
                             'ザコ１
                             g4.DrawImage(Me.PicZak1_1_4.Image, ch_Teki1_1_Px(iRoop) - 15 + 35, ch_Teki1_1_Py(iRoop) - 9, 54, 48)
+                            g.Dispose()
+                            mtx.Dispose()
+                            g2.Dispose()
+                            mtx2.Dispose()
+                            g4.Dispose()
+                            mtx4.Dispose()
 
                         End If
 
@@ -207,19 +218,19 @@ Partial Public Class Form1
                             ' No transform is used here, so draw order sets the stacking. Each
                             ' flame goes down before the part that covers its root, and the rear
                             ' part goes before the hull.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Sfs0_3.Image, ch_Teki1_1_Px(iRoop) - 183 + 19 + 2.8F * ch_Teki1_1_Rt1_2(iRoop), ch_Teki1_1_Py(iRoop) - 43 + 78 - 1.4F * ch_Teki1_1_Rt1_3(iRoop), 90, 30)
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Sfs0_0.Image, ch_Teki1_1_Px(iRoop) - 183, ch_Teki1_1_Py(iRoop) - 43, 396, 116)
+                            g0.DrawImage(Me.PicSt2_Sfs0_3.Image, ch_Teki1_1_Px(iRoop) - 183 + 19 + 2.8F * ch_Teki1_1_Rt1_2(iRoop), ch_Teki1_1_Py(iRoop) - 43 + 78 - 1.4F * ch_Teki1_1_Rt1_3(iRoop), 90, 30)
+                            g0.DrawImage(Me.PicSt2_Sfs0_0.Image, ch_Teki1_1_Px(iRoop) - 183, ch_Teki1_1_Py(iRoop) - 43, 396, 116)
 
                             ' With n = BkfCnt1_1, the flame is 190 - 19n wide and 48 - 4.8n high,
                             ' and the left edge stays fixed. y moves down by 2.4n, half the height
                             ' loss, so the flame stays centred as it shrinks. At n = 5 it is 95 by
                             ' 24 and shifted 12 down.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(iRoop) - 183 + 88 + 0.5F * ch_Teki1_1_Rt1_2(iRoop) + 202, ch_Teki1_1_Py(iRoop) - 43 + 112 - 4.9F * ch_Teki1_1_Rt1_3(iRoop) + 34 + 2.4F * ch_Teki1_1_BkfCnt1_1(iRoop), 190 - 19 * ch_Teki1_1_BkfCnt1_1(iRoop), 48 - 4.8F * ch_Teki1_1_BkfCnt1_1(iRoop))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Sfs0_2.Image, ch_Teki1_1_Px(iRoop) - 183 + 88 + 0.5F * ch_Teki1_1_Rt1_2(iRoop), ch_Teki1_1_Py(iRoop) - 43 + 112 - 4.9F * ch_Teki1_1_Rt1_3(iRoop), 248, 78) 'Width248Height78
+                            g0.DrawImage(Me.PicSt2_Sfs0_2_Bkf00.Image, ch_Teki1_1_Px(iRoop) - 183 + 88 + 0.5F * ch_Teki1_1_Rt1_2(iRoop) + 202, ch_Teki1_1_Py(iRoop) - 43 + 112 - 4.9F * ch_Teki1_1_Rt1_3(iRoop) + 34 + 2.4F * ch_Teki1_1_BkfCnt1_1(iRoop), 190 - 19 * ch_Teki1_1_BkfCnt1_1(iRoop), 48 - 4.8F * ch_Teki1_1_BkfCnt1_1(iRoop))
+                            g0.DrawImage(Me.PicSt2_Sfs0_2.Image, ch_Teki1_1_Px(iRoop) - 183 + 88 + 0.5F * ch_Teki1_1_Rt1_2(iRoop), ch_Teki1_1_Py(iRoop) - 43 + 112 - 4.9F * ch_Teki1_1_Rt1_3(iRoop), 248, 78) 'Width248Height78
                             ' This follows the same rule with a 200 by 58 flame: y shifts by 2.9n,
                             ' half of the 5.8n height loss.
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Sfs0_1_Bkf00.Image, ch_Teki1_1_Px(iRoop) - 183 + 196 - 2.2F * ch_Teki1_1_Rt1_2(iRoop) + 183, ch_Teki1_1_Py(iRoop) - 43 - 108 + 4.8F * ch_Teki1_1_Rt1_3(iRoop) + 47 + 2.9F * ch_Teki1_1_BkfCnt1_1(iRoop), 200 - 20 * ch_Teki1_1_BkfCnt1_1(iRoop), 58 - 5.8F * ch_Teki1_1_BkfCnt1_1(iRoop))
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Sfs0_1.Image, ch_Teki1_1_Px(iRoop) - 183 + 196 - 2.2F * ch_Teki1_1_Rt1_2(iRoop), ch_Teki1_1_Py(iRoop) - 43 - 108 + 4.8F * ch_Teki1_1_Rt1_3(iRoop), 202, 148) 'Width=202Height=148
+                            g0.DrawImage(Me.PicSt2_Sfs0_1_Bkf00.Image, ch_Teki1_1_Px(iRoop) - 183 + 196 - 2.2F * ch_Teki1_1_Rt1_2(iRoop) + 183, ch_Teki1_1_Py(iRoop) - 43 - 108 + 4.8F * ch_Teki1_1_Rt1_3(iRoop) + 47 + 2.9F * ch_Teki1_1_BkfCnt1_1(iRoop), 200 - 20 * ch_Teki1_1_BkfCnt1_1(iRoop), 58 - 5.8F * ch_Teki1_1_BkfCnt1_1(iRoop))
+                            g0.DrawImage(Me.PicSt2_Sfs0_1.Image, ch_Teki1_1_Px(iRoop) - 183 + 196 - 2.2F * ch_Teki1_1_Rt1_2(iRoop), ch_Teki1_1_Py(iRoop) - 43 - 108 + 4.8F * ch_Teki1_1_Rt1_3(iRoop), 202, 148) 'Width=202Height=148
 
                         End If
 
@@ -290,10 +301,12 @@ Partial Public Class Form1
                                 ' Px - 178 and the flame shrinks toward it. y shifts by 7.4n, half
                                 ' of the 14.8n height loss.
                                 g6.DrawImage(Me.PicZak4_Robo0_0_Bd00.Image, ch_Teki1_1_Px(iRoop) - 225 + 47 - 500 + 50 * ch_Teki1_1_BkfCnt1_1(iRoop), ch_Teki1_1_Py(iRoop) - 127 + 225 - 74 + 7.4F * ch_Teki1_1_BkfCnt1_1(iRoop), 500 - 50 * ch_Teki1_1_BkfCnt1_1(iRoop), 148 - 14.8F * ch_Teki1_1_BkfCnt1_1(iRoop))
+                                g6.Dispose()
+                                mtx6.Dispose()
                             End If
 
                             '本体
-                            Graphics.FromImage(CanvasWork).DrawImage(Me.PicSt2_Zak12_Robo0_0.Image, ch_Teki1_1_Px(iRoop) - 225, ch_Teki1_1_Py(iRoop) - 127, 480, 284)
+                            g0.DrawImage(Me.PicSt2_Zak12_Robo0_0.Image, ch_Teki1_1_Px(iRoop) - 225, ch_Teki1_1_Py(iRoop) - 127, 480, 284)
 
                             ' Everything from here on is drawn after the body, so these copies
                             ' appear in front of it.
@@ -332,6 +345,14 @@ Partial Public Class Form1
                                 g4.DrawImage(Me.PicZak4_Robo0_4_Bkf00.Image, ch_Teki1_1_Px(iRoop) - 225 - ch_Jiki1_1_Shot1_1_MAX + 90 - 9 * ch_Teki1_1_Rt1_2(iRoop) + 299 + 468, ch_Teki1_1_Py(iRoop) - 127 - ch_Teki1_1_Bakuhatuen1_1_0_MAX - 154 + 2 + 4.9F * ch_Teki1_1_BkfCnt1_1(iRoop), 350 - 35 * ch_Teki1_1_BkfCnt1_1(iRoop), 98 - 9.8F * ch_Teki1_1_BkfCnt1_1(iRoop))
                                 g4.DrawImage(Me.PicSt2_Zak12_Robo0_4.Image, ch_Teki1_1_Px(iRoop) - 225 - ch_Jiki1_1_Shot1_1_MAX + 90 - 9 * ch_Teki1_1_Rt1_2(iRoop) + 299 + 10, ch_Teki1_1_Py(iRoop) - 127 - ch_Teki1_1_Bakuhatuen1_1_0_MAX - 154, 500, 300)
                             End If
+                            g5.Dispose()
+                            mtx.Dispose()
+                            g2.Dispose()
+                            mtx2.Dispose()
+                            g3.Dispose()
+                            mtx3.Dispose()
+                            g4.Dispose()
+                            mtx4.Dispose()
 
 
                         End If
@@ -388,6 +409,7 @@ Partial Public Class Form1
 
         End If '--If m_Back_No = 2 Then
 
+        g0.Dispose()
     End Sub
 
 

@@ -15,18 +15,21 @@ Partial Public Class Form1
         If m_GameTime >= -1601 And m_GameTime <= -500 Then
             Dim CanvasTama As Graphics = Graphics.FromImage(CanvasWork)
             CanvasTama.FillRectangle(Brushes.Black, 0, 0, B1280, B720)
+            CanvasTama.Dispose()
         End If
         ' Grows from the centre (640, 360). At -1501 (100 ticks in) it is 640x360 at (320, 180).
         ' At -1401 it fills 1280x720.
         If m_GameTime >= -1601 And m_GameTime <= -1400 Then
             Dim CanvasTama As Graphics = Graphics.FromImage(CanvasWork)
             CanvasTama.DrawImage(PicTitleCg01.Image, 640 - 3.2F * (m_GameTime + 1601), 360 - 1.8F * (m_GameTime + 1601), 6.4F * (m_GameTime + 1601), 3.6F * (m_GameTime + 1601))
+            CanvasTama.Dispose()
         End If
 
         ' Holds the full-screen title for 300 ticks.
         If m_GameTime >= -1399 And m_GameTime <= -1100 Then
             Dim CanvasTama As Graphics = Graphics.FromImage(CanvasWork)
             CanvasTama.DrawImage(PicTitleCg01.Image, 0, 0, B1280, B720)
+            CanvasTama.Dispose()
         End If
 
         ' Reverse of the zoom. Left and top move in by 3.2 and 1.8 per tick while the size drops
@@ -34,6 +37,7 @@ Partial Public Class Form1
         If m_GameTime >= -1099 And m_GameTime <= -900 Then
             Dim CanvasTama As Graphics = Graphics.FromImage(CanvasWork)
             CanvasTama.DrawImage(PicTitleCg01.Image, 3.2F * (m_GameTime + 1099), 1.8F * (m_GameTime + 1099), 1280 - (6.4F * (m_GameTime + 1099)), 720 - (3.6F * (m_GameTime + 1099)))
+            CanvasTama.Dispose()
         End If
 
     End Sub

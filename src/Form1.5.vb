@@ -7,207 +7,209 @@ Partial Public Class Form1
         ' only drawn in the frames where they are also moved.
         If m_Back_No <> 2 Then Exit Sub
         If m_GameTime < 201 Or 20000 < m_GameTime Then Exit Sub
+        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         ' The black fill clears the previous frame before the layers are drawn. Later calls paint
         ' over earlier ones, so layers 5 to 7 cover the thin lines behind them.
-        Graphics.FromImage(CanvasWork).FillRectangle(Brushes.Black, 0, 0, B1280, B720)
+        g.FillRectangle(Brushes.Black, 0, 0, B1280, B720)
         '小背景パーツ(壁)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(0), ch_Back1_0_0_O_B00_Py(0) + 340), New Size(B1280, 40)),
             New Rectangle(New Point(0, 0), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
         ' Each strip is drawn a second time one canvas width to the right. With Px in -1279..0,
         ' the pair covers the whole 1280 px width and leaves no gap at the seam.
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(0) + B1280, ch_Back1_0_0_O_B00_Py(0) + 340), New Size(B1280, 40)),
             New Rectangle(New Point(0, 0), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
 
         '小背景パーツ(壁) 部分
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(1), ch_Back1_0_0_O_B00_Py(1) + 340 - 40), New Size(B1280, 40)),
             New Rectangle(New Point(0, 40), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
         ' Layers 1 to 4 take source band 40*i and draw it twice: once 40*i above the centre strip
         ' at y 340 and once 40*i below it. The bands mirror outward, so layer 4 lands at y 180 and
         ' y 500.
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(1) + B1280, ch_Back1_0_0_O_B00_Py(1) + 340 - 40), New Size(B1280, 40)),
             New Rectangle(New Point(0, 40), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(1), ch_Back1_0_0_O_B00_Py(1) + 340 + 40), New Size(B1280, 40)),
             New Rectangle(New Point(0, 40), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(1) + B1280, ch_Back1_0_0_O_B00_Py(1) + 340 + 40), New Size(B1280, 40)),
             New Rectangle(New Point(0, 40), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
 
         '小背景パーツ(壁) 部分
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(2), ch_Back1_0_0_O_B00_Py(2) + 340 - 80), New Size(B1280, 40)),
             New Rectangle(New Point(0, 80), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(2) + B1280, ch_Back1_0_0_O_B00_Py(2) + 340 - 80), New Size(B1280, 40)),
             New Rectangle(New Point(0, 80), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(2), ch_Back1_0_0_O_B00_Py(2) + 340 + 80), New Size(B1280, 40)),
             New Rectangle(New Point(0, 80), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(2) + B1280, ch_Back1_0_0_O_B00_Py(2) + 340 + 80), New Size(B1280, 40)),
             New Rectangle(New Point(0, 80), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
 
         '小背景パーツ(壁) 部分
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(3), ch_Back1_0_0_O_B00_Py(3) + 340 - 120), New Size(B1280, 40)),
             New Rectangle(New Point(0, 120), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(3) + B1280, ch_Back1_0_0_O_B00_Py(3) + 340 - 120), New Size(B1280, 40)),
             New Rectangle(New Point(0, 120), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(3), ch_Back1_0_0_O_B00_Py(3) + 340 + 120), New Size(B1280, 40)),
             New Rectangle(New Point(0, 120), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(3) + B1280, ch_Back1_0_0_O_B00_Py(3) + 340 + 120), New Size(B1280, 40)),
             New Rectangle(New Point(0, 120), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
 
         '小背景パーツ(壁) 部分
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(4), ch_Back1_0_0_O_B00_Py(4) + 340 - 160), New Size(B1280, 40)),
             New Rectangle(New Point(0, 160), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(4) + B1280, ch_Back1_0_0_O_B00_Py(4) + 340 - 160), New Size(B1280, 40)),
             New Rectangle(New Point(0, 160), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(4), ch_Back1_0_0_O_B00_Py(4) + 340 + 160), New Size(B1280, 40)),
             New Rectangle(New Point(0, 160), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Line1_1.Image,
+        g.DrawImage(PicBack_Line1_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(4) + B1280, ch_Back1_0_0_O_B00_Py(4) + 340 + 160), New Size(B1280, 40)),
             New Rectangle(New Point(0, 160), New Size(B1280, 40)),
             GraphicsUnit.Pixel)
 
         '小背景パーツ(壁)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(5), CInt(ch_Back1_0_0_O_B00_Py(5) + 360 - 194 - 0.6 * ch_Back1_0_0_O_B00_Rt1_2(5) + 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 0), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
         ' Layer 5 cuts two 97 px slices from source rows 0 and 98 and stacks them above and below
         ' y 360. Both stacks move apart by 0.6*Rt1_2(5). With Rt1_2(5) = 10, the upper stack
         ' starts at CInt(360-194-6+1) = 161 and the lower one at CInt(360+6-1) = 365.
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(5) + B1280, CInt(ch_Back1_0_0_O_B00_Py(5) + 360 - 194 - 0.6 * ch_Back1_0_0_O_B00_Rt1_2(5) + 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 0), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(5), CInt(ch_Back1_0_0_O_B00_Py(5) + 360 - 97 - 0.6 * ch_Back1_0_0_O_B00_Rt1_2(5) + 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 98), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(5) + B1280, CInt(ch_Back1_0_0_O_B00_Py(5) + 360 - 97 - 0.6 * ch_Back1_0_0_O_B00_Rt1_2(5) + 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 98), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(5), CInt(ch_Back1_0_0_O_B00_Py(5) + 360 + 0.6 * ch_Back1_0_0_O_B00_Rt1_2(5) - 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 0), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(5) + B1280, CInt(ch_Back1_0_0_O_B00_Py(5) + 360 + 0.6 * ch_Back1_0_0_O_B00_Rt1_2(5) - 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 0), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(5), CInt(ch_Back1_0_0_O_B00_Py(5) + 360 + 97 + 0.6 * ch_Back1_0_0_O_B00_Rt1_2(5) - 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 98), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(5) + B1280, CInt(ch_Back1_0_0_O_B00_Py(5) + 360 + 97 + 0.6 * ch_Back1_0_0_O_B00_Rt1_2(5) - 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 98), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
 
         '小背景パーツ(壁)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(6), CInt(ch_Back1_0_0_O_B00_Py(6) + 360 - 194 - 0.9 * ch_Back1_0_0_O_B00_Rt1_2(6) + 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 0), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
         ' Same layout as layer 5, but the spread factor is 0.9. The same Rt1_2 value therefore
         ' opens this layer wider than layer 5.
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(6) + B1280, CInt(ch_Back1_0_0_O_B00_Py(6) + 360 - 194 - 0.9 * ch_Back1_0_0_O_B00_Rt1_2(6) + 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 0), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(6), CInt(ch_Back1_0_0_O_B00_Py(6) + 360 - 97 - 0.9 * ch_Back1_0_0_O_B00_Rt1_2(6) + 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 98), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(6) + B1280, CInt(ch_Back1_0_0_O_B00_Py(6) + 360 - 97 - 0.9 * ch_Back1_0_0_O_B00_Rt1_2(6) + 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 98), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(6), CInt(ch_Back1_0_0_O_B00_Py(6) + 360 + 0.9 * ch_Back1_0_0_O_B00_Rt1_2(6) - 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 0), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(6) + B1280, CInt(ch_Back1_0_0_O_B00_Py(6) + 360 + 0.9 * ch_Back1_0_0_O_B00_Rt1_2(6) - 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 0), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(6), CInt(ch_Back1_0_0_O_B00_Py(6) + 360 + 97 + 0.9 * ch_Back1_0_0_O_B00_Rt1_2(6) - 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 98), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_1.Image,
+        g.DrawImage(PicBack_Bou0_1.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(6) + B1280, CInt(ch_Back1_0_0_O_B00_Py(6) + 360 + 97 + 0.9 * ch_Back1_0_0_O_B00_Rt1_2(6) - 1)), New Size(B1280, 97)),
             New Rectangle(New Point(0, 98), New Size(B1280, 97)),
             GraphicsUnit.Pixel)
 
         '小背景パーツ(壁)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_2.Image,
+        g.DrawImage(PicBack_Bou0_2.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(7), ch_Back1_0_0_O_B00_Py(7) + 360 - 338 - ch_Back1_0_0_O_B00_Rt1_2(7) + 1), New Size(B1280, 169)),
             New Rectangle(New Point(0, 0), New Size(B1280, 169)),
             GraphicsUnit.Pixel)
         ' Layer 7 uses 169 px slices from rows 0 and 170, and the spread is the full Rt1_2(7) with
         ' no factor. With Rt1_2(7) = 10, the upper stack starts at 360-338-10+1 = 13 and the lower
         ' one at 360+10-1 = 369.
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_2.Image,
+        g.DrawImage(PicBack_Bou0_2.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(7) + B1280, ch_Back1_0_0_O_B00_Py(7) + 360 - 338 - ch_Back1_0_0_O_B00_Rt1_2(7) + 1), New Size(B1280, 169)),
             New Rectangle(New Point(0, 0), New Size(B1280, 169)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_2.Image,
+        g.DrawImage(PicBack_Bou0_2.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(7), ch_Back1_0_0_O_B00_Py(7) + 360 - 169 - ch_Back1_0_0_O_B00_Rt1_2(7) + 1), New Size(B1280, 169)),
             New Rectangle(New Point(0, 170), New Size(B1280, 169)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_2.Image,
+        g.DrawImage(PicBack_Bou0_2.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(7) + B1280, ch_Back1_0_0_O_B00_Py(7) + 360 - 169 - ch_Back1_0_0_O_B00_Rt1_2(7) + 1), New Size(B1280, 169)),
             New Rectangle(New Point(0, 170), New Size(B1280, 169)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_2.Image,
+        g.DrawImage(PicBack_Bou0_2.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(7), ch_Back1_0_0_O_B00_Py(7) + 360 + ch_Back1_0_0_O_B00_Rt1_2(7) - 1), New Size(B1280, 169)),
             New Rectangle(New Point(0, 0), New Size(B1280, 169)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_2.Image,
+        g.DrawImage(PicBack_Bou0_2.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(7) + B1280, ch_Back1_0_0_O_B00_Py(7) + 360 + ch_Back1_0_0_O_B00_Rt1_2(7) - 1), New Size(B1280, 169)),
             New Rectangle(New Point(0, 0), New Size(B1280, 169)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_2.Image,
+        g.DrawImage(PicBack_Bou0_2.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(7), ch_Back1_0_0_O_B00_Py(7) + 360 + 169 + ch_Back1_0_0_O_B00_Rt1_2(7) - 1), New Size(B1280, 169)),
             New Rectangle(New Point(0, 170), New Size(B1280, 169)),
             GraphicsUnit.Pixel)
-        Graphics.FromImage(CanvasWork).DrawImage(PicBack_Bou0_2.Image,
+        g.DrawImage(PicBack_Bou0_2.Image,
             New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(7) + B1280, ch_Back1_0_0_O_B00_Py(7) + 360 + 169 + ch_Back1_0_0_O_B00_Rt1_2(7) - 1), New Size(B1280, 169)),
             New Rectangle(New Point(0, 170), New Size(B1280, 169)),
             GraphicsUnit.Pixel)
 
+        g.Dispose()
     End Sub
 
     Private Sub MoveBack2_0_0_O_B01()
