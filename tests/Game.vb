@@ -14,12 +14,12 @@ Module Game
     Private Const Members As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
 
     ''' <summary>
-    ''' Makes a Form1 and runs its Load handler from the output folder, where the build puts the
-    ''' images and sounds. The timer that Load enables is switched off again, so only the test's
-    ''' own Tick calls move the game.
+    ''' Makes a Form1 and runs its Load handler from the given folder, by default the output
+    ''' folder, where the build puts the images and sounds. The timer that Load enables is switched
+    ''' off again, so only the test's own Tick calls move the game.
     ''' </summary>
-    Function Start() As Form1
-        Directory.SetCurrentDirectory(AppDomain.CurrentDomain.BaseDirectory)
+    Function Start(Optional folder As String = Nothing) As Form1
+        Directory.SetCurrentDirectory(If(folder, AppDomain.CurrentDomain.BaseDirectory))
         Dim f As New Form1()
         Run(f, "Form1_Load", f, EventArgs.Empty)
         Control(Of Timer)(f, "Timer1").Enabled = False

@@ -20,6 +20,10 @@ Public Class JobTests
         Game.Tick(f)
         Assert.Equal(1, Game.Number(f, "m_Back_No"))
         Assert.Equal(199, Game.Number(f, "m_GameTime"))
+
+        ' Started from another folder, as from a shortcut, Load still reads every picture.
+        Dim elsewhere = Game.Start(IO.Path.GetTempPath())
+        Assert.NotNull(Game.Control(Of PictureBox)(elsewhere, "PicCdCg15").Image)
     End Sub
 
     ' Job 2: from m_GameTime -1200 to 200 the arrow keys choose the ship.
