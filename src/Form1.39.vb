@@ -14,18 +14,18 @@ Partial Public Class Form1
                         ' degrees, and CInt rounds that to whole degrees. The rectangle is offset
                         ' by half the sprite size (21, 6 for 42 × 12) so the sprite is centred on
                         ' (x, y).
-                        Dim Martix1 As New System.Drawing.Drawing2D.Matrix
+                        Dim Matrix1 As New System.Drawing.Drawing2D.Matrix
                         '座標変換
-                        Martix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1)))
+                        Matrix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1)))
                         '描画先とするImageオブジェクトからGraphicsオブジェクトを作成する
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
                         ' Each bullet gets a fresh Graphics whose transform holds only its own
                         ' rotation, so one bullet's rotation never carries into the next.
-                        g.Transform = Martix1
+                        g.Transform = Matrix1
                         '画像を描く
                         g.DrawImage(PicBoss1_Val06.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1) - 21, ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1) - 6), New System.Drawing.Size(42, 12)), New Rectangle(New Point(0, 0), New System.Drawing.Size(42, 12)), GraphicsUnit.Pixel)
                         g.Dispose()
-                        Martix1.Dispose()
+                        Matrix1.Dispose()
                     End If
                 Next
             Next
@@ -36,16 +36,16 @@ Partial Public Class Form1
             For Kazu0 As Integer = 38 To 41
                 For Kazu1 As Integer = 0 To 19
                     If (ch_Teki1_1_Bw_U_V1_Val1_0_0_active(Kazu0, Kazu1) = 1) Then
-                        Dim Martix1 As New System.Drawing.Drawing2D.Matrix
+                        Dim Matrix1 As New System.Drawing.Drawing2D.Matrix
                         '座標変換
-                        Martix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1)))
+                        Matrix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1)))
                         '描画先とするImageオブジェクトからGraphicsオブジェクトを作成する
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = Martix1
+                        g.Transform = Matrix1
                         '画像を描く
                         g.DrawImage(PicBoss1_2_3_Val00.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1) - 34, ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1) - 12), New System.Drawing.Size(68, 24)), New Rectangle(New Point(0, 0), New System.Drawing.Size(68, 24)), GraphicsUnit.Pixel)
                         g.Dispose()
-                        Martix1.Dispose()
+                        Matrix1.Dispose()
                     End If
                 Next
             Next
@@ -54,16 +54,16 @@ Partial Public Class Form1
             For Kazu0 As Integer = 9 To 15
                 For Kazu1 As Integer = 0 To 19
                     If (ch_Teki1_1_Bw_U_V1_Val1_0_0_active(Kazu0, Kazu1) = 1) Then
-                        Dim Martix1 As New System.Drawing.Drawing2D.Matrix
+                        Dim Matrix1 As New System.Drawing.Drawing2D.Matrix
                         '座標変換
-                        Martix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1)))
+                        Matrix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1)))
                         '描画先とするImageオブジェクトからGraphicsオブジェクトを作成する
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = Martix1
+                        g.Transform = Matrix1
                         '画像を描く
                         g.DrawImage(PicZak1_1_4_Val01.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val1_0_0_x(Kazu0, Kazu1) - 21, ch_Teki1_1_Bw_U_V1_Val1_0_0_y(Kazu0, Kazu1) - 9), New System.Drawing.Size(42, 18)), New Rectangle(New Point(0, 0), New System.Drawing.Size(42, 18)), GraphicsUnit.Pixel)
                         g.Dispose()
-                        Martix1.Dispose()
+                        Matrix1.Dispose()
                     End If
                 Next
             Next
@@ -211,16 +211,16 @@ Partial Public Class Form1
             For Kazu0 As Integer = 38 To 41
                 For Kazu1 As Integer = 0 To 19
                     If (ch_Teki1_1_Bw_U_V1_Val2_0_0_active(Kazu0, Kazu1) = 1) Then
-                        Dim Martix1 As New System.Drawing.Drawing2D.Matrix
+                        Dim Matrix1 As New System.Drawing.Drawing2D.Matrix
                         '座標変換
-                        Martix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val2_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V1_Val2_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V1_Val2_0_0_y(Kazu0, Kazu1)))
+                        Matrix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V1_Val2_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V1_Val2_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V1_Val2_0_0_y(Kazu0, Kazu1)))
                         '描画先とするImageオブジェクトからGraphicsオブジェクトを作成する
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = Martix1
+                        g.Transform = Matrix1
                         '画像を描く
                         g.DrawImage(PicBoss1_2_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V1_Val2_0_0_x(Kazu0, Kazu1) - 27, ch_Teki1_1_Bw_U_V1_Val2_0_0_y(Kazu0, Kazu1) - 14), New System.Drawing.Size(54, 28)), New Rectangle(New Point(0, 0), New System.Drawing.Size(54, 28)), GraphicsUnit.Pixel)
                         g.Dispose()
-                        Martix1.Dispose()
+                        Matrix1.Dispose()
                     End If
                 Next
             Next
@@ -361,16 +361,16 @@ Partial Public Class Form1
             For Kazu0 As Integer = 16 To 19
                 For Kazu1 As Integer = 0 To 59
                     If (ch_Teki1_1_Bw_U_V3_Val0_0_0_active(Kazu0, Kazu1) = 1) Then
-                        Dim Martix1 As New System.Drawing.Drawing2D.Matrix
+                        Dim Matrix1 As New System.Drawing.Drawing2D.Matrix
                         '座標変換
-                        Martix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V3_Val0_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V3_Val0_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V3_Val0_0_0_y(Kazu0, Kazu1)))
+                        Matrix1.RotateAt(CInt(180 + ch_Teki1_1_Bw_U_V3_Val0_0_0_dr(Kazu0, Kazu1) * 180 / Math.PI), New System.Drawing.Point(ch_Teki1_1_Bw_U_V3_Val0_0_0_x(Kazu0, Kazu1), ch_Teki1_1_Bw_U_V3_Val0_0_0_y(Kazu0, Kazu1)))
                         '描画先とするImageオブジェクトからGraphicsオブジェクトを作成する
                         Dim g As Graphics = Graphics.FromImage(CanvasWork)
-                        g.Transform = Martix1
+                        g.Transform = Matrix1
                         '画像を描く
                         g.DrawImage(PicSt2_Sfs0_1_Val02.Image, New Rectangle(New Point(ch_Teki1_1_Bw_U_V3_Val0_0_0_x(Kazu0, Kazu1) - 21, ch_Teki1_1_Bw_U_V3_Val0_0_0_y(Kazu0, Kazu1) - 7), New System.Drawing.Size(42, 14)), New Rectangle(New Point(0, 0), New System.Drawing.Size(42, 14)), GraphicsUnit.Pixel)
                         g.Dispose()
-                        Martix1.Dispose()
+                        Matrix1.Dispose()
                     End If
                 Next
             Next
