@@ -142,7 +142,7 @@ Partial Public Class Form1
 
                 ' Flames vanish 100 pixels past the 1280 by 720 frame. The parking position lies
                 ' far outside that box.
-                If ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) >= 1280 + 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) >= 720 + 100 Then
+                If ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) >= B1280 + 100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) <= -100 Or ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) >= B720 + 100 Then
                     'フレーム外に出ると消える
                     ch_Jiki1_1_Bakuhatuen1_1_0_x(I1_1_0) = -2550
                     ch_Jiki1_1_Bakuhatuen1_1_0_y(I1_1_0) = -3550
@@ -447,7 +447,7 @@ Partial Public Class Form1
                     ch_Item1_1_Active2(I1_1_0, J1_1_0) = 1
                 End If
 
-                If ch_Item1_1_x(I1_1_0, J1_1_0) <= -100 Or ch_Item1_1_x(I1_1_0, J1_1_0) >= 1280 + 100 Or ch_Item1_1_y(I1_1_0, J1_1_0) <= -100 Or ch_Item1_1_y(I1_1_0, J1_1_0) >= 720 + 100 Then
+                If ch_Item1_1_x(I1_1_0, J1_1_0) <= -100 Or ch_Item1_1_x(I1_1_0, J1_1_0) >= B1280 + 100 Or ch_Item1_1_y(I1_1_0, J1_1_0) <= -100 Or ch_Item1_1_y(I1_1_0, J1_1_0) >= B720 + 100 Then
                     'フレーム外に出ると消える
                     ch_Item1_1_x(I1_1_0, J1_1_0) = -5550
                     ch_Item1_1_y(I1_1_0, J1_1_0) = 5550

@@ -74,7 +74,7 @@ Partial Public Class Form1
                     ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) += ch_Teki1_1_Bw_U_V1_Val0_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_Bw_U_V1_Val0_0_0_dr(ie0, ie1))
                     ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) += ch_Teki1_1_Bw_U_V1_Val0_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_Bw_U_V1_Val0_0_0_dr(ie0, ie1))
                     '     TEÁØÑÂõ≤ÂÜÖÂ§ñÂà§ÂÆö
-                    If ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) <= -60 Or ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) >= (1280 + 60) Or ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) <= -600 Or ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) >= (1260 + 60) Then
+                    If ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) <= -60 Or ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) >= (B1280 + 60) Or ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) <= -600 Or ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) >= (1260 + 60) Then
                         ch_Teki1_1_Bw_U_V1_Val0_0_0_x(ie0, ie1) = 3830
                         ch_Teki1_1_Bw_U_V1_Val0_0_0_y(ie0, ie1) = 355
                         ch_Teki1_1_Bw_U_V1_Val0_0_0_dx(ie0, ie1) = 0
@@ -352,7 +352,7 @@ Partial Public Class Form1
                     ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) += ch_Teki1_1_Bw_U_V1_Val1_0_0_dx(ie0, ie1) * Math.Cos(ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(ie0, ie1))
                     ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) += ch_Teki1_1_Bw_U_V1_Val1_0_0_dy(ie0, ie1) * Math.Sin(ch_Teki1_1_Bw_U_V1_Val1_0_0_dr(ie0, ie1))
                     '     TEÁØÑÂõ≤ÂÜÖÂ§ñÂà§ÂÆö
-                    If ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) <= -60 Or ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) >= (1280 + 60) Or ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) <= -600 Or ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) >= (1260 + 60) Then
+                    If ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) <= -60 Or ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) >= (B1280 + 60) Or ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) <= -600 Or ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) >= (1260 + 60) Then
                         ch_Teki1_1_Bw_U_V1_Val1_0_0_x(ie0, ie1) = 3830
                         ch_Teki1_1_Bw_U_V1_Val1_0_0_y(ie0, ie1) = 355
                         ch_Teki1_1_Bw_U_V1_Val1_0_0_dx(ie0, ie1) = 0

@@ -36,7 +36,7 @@ Partial Public Class Form1
         ' by 6.4 and 3.6, so the centre stays at (640, 360). At -900 the image is 6.4x3.6.
         If m_GameTime >= -1099 And m_GameTime <= -900 Then
             Dim CanvasTama As Graphics = Graphics.FromImage(CanvasWork)
-            CanvasTama.DrawImage(PicTitleCg01.Image, 3.2F * (m_GameTime + 1099), 1.8F * (m_GameTime + 1099), 1280 - (6.4F * (m_GameTime + 1099)), 720 - (3.6F * (m_GameTime + 1099)))
+            CanvasTama.DrawImage(PicTitleCg01.Image, 3.2F * (m_GameTime + 1099), 1.8F * (m_GameTime + 1099), B1280 - (6.4F * (m_GameTime + 1099)), B720 - (3.6F * (m_GameTime + 1099)))
             CanvasTama.Dispose()
         End If
 
