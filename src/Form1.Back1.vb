@@ -12,10 +12,10 @@ Partial Public Class Form1
     ''' 2. The stage and time test must match MoveBack1_0_0_O_B01.
     ''' </summary>
     Private Sub DisplayBack1_0_0_O_B01(ByVal CanvasWork As Bitmap)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
         If m_Back_No = 1 Or m_Back_No = 3 Then
             If m_GameTime >= 201 And m_GameTime <= 20000 Then
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 ' The groups part and expose the middle, so the canvas is filled black first.
                 ' Otherwise the previous frame would show through the gap.
                 g.FillRectangle(Brushes.Black, 0, 0, B1280, B720)
@@ -70,9 +70,9 @@ Partial Public Class Form1
                 g.DrawImage(PicBack_Bou0_2.Image, New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(2), ch_Back1_0_0_O_B00_Py(2) + 360 + 169 + ch_Back1_0_0_O_B00_Rt1_2(2) - 1), New Size(B1280, 169)), New Rectangle(New Point(0, 170), New Size(B1280, 169)), GraphicsUnit.Pixel)
                 g.DrawImage(PicBack_Bou0_2.Image, New Rectangle(New Point(ch_Back1_0_0_O_B00_Px(2) + B1280, ch_Back1_0_0_O_B00_Py(2) + 360 + 169 + ch_Back1_0_0_O_B00_Rt1_2(2) - 1), New Size(B1280, 169)), New Rectangle(New Point(0, 170), New Size(B1280, 169)), GraphicsUnit.Pixel)
 
+                g.Dispose()
             End If
         End If
-        g.Dispose()
     End Sub
 
 

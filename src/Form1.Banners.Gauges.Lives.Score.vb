@@ -193,13 +193,13 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Draw_Gage1_1_1(CanvasWork As Bitmap)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         ' The gauges and the life and score displays start at frame 201, right after the 200-frame
         ' title period, and 100 frames before the start banner.
         If m_GameTime >= 200 + 1 Then
 
 
             If m_Gage_On = 1 Then
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
 
                 'ゲージの表示 Live  と　SHOT
 
@@ -354,10 +354,10 @@ Partial Public Class Form1
                 Font1.Dispose()
 
 
+                g.Dispose()
             End If
         End If
 
-        g.Dispose()
     End Sub
 
     ''' <summary>
@@ -380,10 +380,10 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DrawJikiSuu1_1_1(CanvasWork As Bitmap, Suu600 As Integer)          'JIKIの残数表示　ON/OFF
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         If m_Back_No = 1 Or m_Back_No = 2 Then
             If m_GameTime >= 200 + 1 Then
                 If m_Jiki_Suu_Gage_On = 1 Then
+                    Dim g As Graphics = Graphics.FromImage(CanvasWork)
                     'タイトル画面終了後
 
                     'プレイヤーの残機数表示
@@ -463,10 +463,10 @@ Partial Public Class Form1
                         sb.Dispose()
                         Font.Dispose()
                     End If
+                    g.Dispose()
                 End If
             End If
         End If
-        g.Dispose()
     End Sub
 
     Private Sub DisplayScore1_1_1(CanvasWork As Bitmap)

@@ -12,9 +12,9 @@ Partial Public Class Form1
     ''' sprite set a slot uses.
     ''' </summary>
     Private Sub DisplayTeki1_1_StNo1(ByVal CanvasWork As Bitmap)
-        Dim g0 As Graphics = Graphics.FromImage(CanvasWork)
         ' For any other stage number nothing is drawn and no explosion advances.
         If m_Back_No = 1 Then
+            Dim g0 As Graphics = Graphics.FromImage(CanvasWork)
             ' Bounds are inclusive, so every per-slot array needs at least ch_Teki1_1_MAX + 1
             ' elements.
             For i = 0 To ch_Teki1_1_MAX
@@ -248,8 +248,8 @@ Partial Public Class Form1
                     End If
                 End If
             Next i
+            g0.Dispose()
         End If
-        g0.Dispose()
     End Sub
 
 End Class

@@ -41,10 +41,10 @@ Partial Public Class Form1
 
     '表示
     Private Sub DisplayTeki1_1_StNo2(ByVal CanvasWork As Bitmap)
-        Dim g0 As Graphics = Graphics.FromImage(CanvasWork)
 
         '1-1
         If m_Back_No = 2 Then
+            Dim g0 As Graphics = Graphics.FromImage(CanvasWork)
 
             ' Draws each active, unexploded enemy of background 2 by index group and runs the
             ' explosion countdown for exploding ones. In other backgrounds nothing here runs, so
@@ -407,9 +407,9 @@ Partial Public Class Form1
 
             Next '--For iRoop = 0 To ch_Teki1_1_MAX
 
+            g0.Dispose()
         End If '--If m_Back_No = 2 Then
 
-        g0.Dispose()
     End Sub
 
 

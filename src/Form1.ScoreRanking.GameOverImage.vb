@@ -30,12 +30,12 @@ Partial Public Class Form1
         ByVal Suu7001 As Integer,
         ByVal Suu7500 As Integer,
         ByVal Color_Y As Color)
-        Dim g As Graphics = Graphics.FromImage(CanvasWork)
         ' The board is drawn only on backgrounds 1 and 2, even while the frame window is open.
         If m_Back_No >= 1 And m_Back_No <= 2 Then
 
             '処理が開始されたらカウント開始
             If (m_GameTime >= Suu7001 And m_GameTime <= Suu7500) Then
+                Dim g As Graphics = Graphics.FromImage(CanvasWork)
                 '空リーダーボード|横長
                 g. _
                     DrawImage(PicScoreBana0_0.Image, New Rectangle(New Point(1389 - 6 * (m_GameTime - Suu7001) + 300, 60), New Size(500, 50)),
@@ -255,9 +255,9 @@ Partial Public Class Form1
 
                 BrushS.Dispose()
                 ScoreDotFont.Dispose()
+                g.Dispose()
             End If
         End If
-        g.Dispose()
     End Sub
 
 #End Region
