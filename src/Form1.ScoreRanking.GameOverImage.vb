@@ -226,26 +226,26 @@ Partial Public Class Form1
                 '3    横行のスコアボード
                 Dim Point21 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 129)
                 ' The third column is offset 800 px right of the first, with the same row and text
-                ' offsets as the other columns.
-                g.DrawString("Sc-No-21" & " : " & Str(m_Score - 5000), ScoreDotFont, BrushS, Point21)
+                ' offsets as the other columns, and its entries continue from 10000 to 14500.
+                g.DrawString("Sc-No-21" & " : " & Str(m_Score - 10000), ScoreDotFont, BrushS, Point21)
                 Dim Point22 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 179)
-                g.DrawString("Sc-No-22" & " : " & Str(m_Score - 5500), ScoreDotFont, BrushS, Point22)
+                g.DrawString("Sc-No-22" & " : " & Str(m_Score - 10500), ScoreDotFont, BrushS, Point22)
                 Dim Point23 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 229)
-                g.DrawString("Sc-No-23" & " : " & Str(m_Score - 6000), ScoreDotFont, BrushS, Point23)
+                g.DrawString("Sc-No-23" & " : " & Str(m_Score - 11000), ScoreDotFont, BrushS, Point23)
                 Dim Point24 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 279)
-                g.DrawString("Sc-No-24" & " : " & Str(m_Score - 6500), ScoreDotFont, BrushS, Point24)
+                g.DrawString("Sc-No-24" & " : " & Str(m_Score - 11500), ScoreDotFont, BrushS, Point24)
                 Dim Point25 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 329)
-                g.DrawString("Sc-No-25" & " : " & Str(m_Score - 7000), ScoreDotFont, BrushS, Point25)
+                g.DrawString("Sc-No-25" & " : " & Str(m_Score - 12000), ScoreDotFont, BrushS, Point25)
                 Dim Point26 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 379)
-                g.DrawString("Sc-No-26" & " : " & Str(m_Score - 7500), ScoreDotFont, BrushS, Point26)
+                g.DrawString("Sc-No-26" & " : " & Str(m_Score - 12500), ScoreDotFont, BrushS, Point26)
                 Dim Point27 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 429)
-                g.DrawString("Sc-No-27" & " : " & Str(m_Score - 8000), ScoreDotFont, BrushS, Point27)
+                g.DrawString("Sc-No-27" & " : " & Str(m_Score - 13000), ScoreDotFont, BrushS, Point27)
                 Dim Point28 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 479)
-                g.DrawString("Sc-No-28" & " : " & Str(m_Score - 8500), ScoreDotFont, BrushS, Point28)
+                g.DrawString("Sc-No-28" & " : " & Str(m_Score - 13500), ScoreDotFont, BrushS, Point28)
                 Dim Point29 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 529)
-                g.DrawString("Sc-No-29" & " : " & Str(m_Score - 9000), ScoreDotFont, BrushS, Point29)
+                g.DrawString("Sc-No-29" & " : " & Str(m_Score - 14000), ScoreDotFont, BrushS, Point29)
                 Dim Point30 = New Point(1389 - 6 * (m_GameTime - Suu7001) + 800 + 61, 579)
-                g.DrawString("Sc-No-30" & " : " & Str(m_Score - 9500), ScoreDotFont, BrushS, Point30)
+                g.DrawString("Sc-No-30" & " : " & Str(m_Score - 14500), ScoreDotFont, BrushS, Point30)
 
                 'スココアボード|スポットライト
                 g. _

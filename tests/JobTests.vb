@@ -128,6 +128,15 @@ Public Class JobTests
             Assert.True(Game.Shown(f, banner.Picture) > 0, banner.Picture)
         Next
 
+        ' Ranks 21 to 30 go on 500 a rank below rank 20: rank 21 under a score draws what rank 11
+        ' draws under a score 5000 lower, so the two lines differ only in the rank's digit.
+        Dim rank21 = RankingLine(f, 20000, 750)
+        Dim rank11 = RankingLine(f, 15000, 350)
+        Dim differ = Enumerable.Range(0, rank21.Width).Where(
+            Function(x) Enumerable.Range(0, rank21.Height).Any(
+                Function(y) rank21.GetPixel(x, y) <> rank11.GetPixel(x, y))).ToList()
+        Assert.InRange(differ.Max() - differ.Min(), 1, 12)
+
         For stage As Integer = 2 To 3
             Game.SetField(f, "m_GameTime", 9198)
             Game.Tick(f)
@@ -360,6 +369,18 @@ Public Class JobTests
     Private Shared Sub MouseMove(f As Form1, x As Integer, y As Integer)
         Game.Run(f, "Form1_MouseMove", f, New MouseEventArgs(MouseButtons.None, 0, x, y, 0))
     End Sub
+
+    ''' <summary>
+    ''' The first line of a ranking board column that starts at x once the board has slid in for
+    ''' 250 ticks.
+    ''' </summary>
+    Private Shared Function RankingLine(f As Form1, score As Integer, x As Integer) As Bitmap
+        Game.SetField(f, "m_Score", score)
+        Game.SetField(f, "m_GameTime", 8750)
+        Dim canvas As New Bitmap(1280, 720)
+        Game.Run(f, "Draw_Score_Ranking", canvas)
+        Return canvas.Clone(New Rectangle(x, 129, 200, 20), canvas.PixelFormat)
+    End Function
 
     ''' <summary>Pure yellow pixels where DisplayScore1_1_1 writes its two lines.</summary>
     Private Shared Function YellowInScoreLines(f As Form1) As Integer
